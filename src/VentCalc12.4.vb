@@ -1,0 +1,4 @@
+Partial Public Class VentCalc12
+    Inherits System.Windows.Forms.Form
+
+End Class
