@@ -399,10 +399,10 @@ Partial Public Class VentCalc12
             Dim hmy(3) As Short
             ' A branch with no size selected takes A's type, so only chosen sizes are compared. A
             ' mismatch clears the output and warns, but the calculation goes on.
-            If X_Combo_A.SelectedIndex > -1 Then hmy(0) = Tips_DT.Rows(Vozd_DT.Rows(iocb.Item(X_Combo_A.Items.IndexOf(X_Combo_A.Text)))("a"))("Тип")
-            If X_Combo_B.SelectedIndex > -1 Then hmy(1) = Tips_DT.Rows(Vozd_DT.Rows(iocb.Item(X_Combo_B.Items.IndexOf(X_Combo_B.Text)))("a"))("Тип") Else hmy(1) = hmy(0)
-            If X_Combo_C.SelectedIndex > -1 Then hmy(2) = Tips_DT.Rows(Vozd_DT.Rows(iocb.Item(X_Combo_C.Items.IndexOf(X_Combo_C.Text)))("a"))("Тип") Else hmy(2) = hmy(0)
-            If X_Combo_D.SelectedIndex > -1 Then hmy(3) = Tips_DT.Rows(Vozd_DT.Rows(iocb.Item(X_Combo_D.Items.IndexOf(X_Combo_D.Text)))("a"))("Тип") Else hmy(3) = hmy(0)
+            If X_Combo_A.SelectedIndex > -1 Then hmy(0) = Tips_DT.Rows(Vozd_DT.Rows(iocb(X_Combo_A.Items.IndexOf(X_Combo_A.Text)))("a"))("Тип")
+            If X_Combo_B.SelectedIndex > -1 Then hmy(1) = Tips_DT.Rows(Vozd_DT.Rows(iocb(X_Combo_B.Items.IndexOf(X_Combo_B.Text)))("a"))("Тип") Else hmy(1) = hmy(0)
+            If X_Combo_C.SelectedIndex > -1 Then hmy(2) = Tips_DT.Rows(Vozd_DT.Rows(iocb(X_Combo_C.Items.IndexOf(X_Combo_C.Text)))("a"))("Тип") Else hmy(2) = hmy(0)
+            If X_Combo_D.SelectedIndex > -1 Then hmy(3) = Tips_DT.Rows(Vozd_DT.Rows(iocb(X_Combo_D.Items.IndexOf(X_Combo_D.Text)))("a"))("Тип") Else hmy(3) = hmy(0)
             If hmy(0) = hmy(1) And hmy(0) = hmy(2) And hmy(0) = hmy(3) Then
             Else
                 OUTTEXT8.Clear()

@@ -389,10 +389,9 @@ Partial Public Class VentCalc12
             If (Tips_DT.Rows(CInt(Vozd_DT.Rows(i_1).Item("a"))).Item("Исп") = True) And Tips_DT.Rows(CInt(Vozd_DT.Rows(i_1).Item("b"))).Item("Исп") Then kol_v += 1
             ' For 250 x 400 the ratio is 1.6. It passes once the limit index reaches size 160.
             If Tips_DT.Rows(CInt(Vozd_DT.Rows(i_1).Item("b"))).Item("Тип") / Tips_DT.Rows(CInt(Vozd_DT.Rows(i_1).Item("a"))).Item("Тип") <= Tips_DT.Rows(vv_delitel).Item("Тип") / 100 Then kol_v += 1
-            ' Rows below index 20 count as round, which matches the 20 round rows built from the
-            ' default size list. kr_pr 1 allows round only, 2 rectangular only, 3 both. Any other
-            ' value lets no row pass.
-            If (i_1 < 20 And (kr_pr = 1 Or kr_pr = 3)) Or (i_1 > 19 And (kr_pr = 2 Or kr_pr = 3)) Then kol_v += 1
+            ' The first Tips_DT.Rows.Count rows are round, one per size. kr_pr 1 allows round only,
+            ' 2 rectangular only, 3 both. Any other value lets no row pass.
+            If (i_1 < Tips_DT.Rows.Count And (kr_pr = 1 Or kr_pr = 3)) Or (i_1 >= Tips_DT.Rows.Count And (kr_pr = 2 Or kr_pr = 3)) Then kol_v += 1
             Vozd_DT.Rows(i_1).Item("u_1") = False
             If kol_v = 3 Then Vozd_DT.Rows(i_1).Item("u_1") = True
             kol_v = 0

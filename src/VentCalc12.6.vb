@@ -395,9 +395,9 @@ Partial Public Class VentCalc12
         ' Each ratio is rounded to two places before the formula. For example, s_p 300 and s_u 700
         ' give 0.43, not 0.4286. An s_u or g_u of zero gives a non-finite Double, and converting
         ' it to Decimal throws OverflowException.
-        Dim F1 As Decimal = Decimal.Round(s_p / s_u, 2)
-        Dim F2 As Decimal = Decimal.Round(s_o / s_u, 2)
-        Dim F3 As Decimal = Decimal.Round(g_o / g_u, 2)
+        Dim F1 As Decimal = Decimal.Round(CDec(s_p / s_u), 2)
+        Dim F2 As Decimal = Decimal.Round(CDec(s_o / s_u), 2)
+        Dim F3 As Decimal = Decimal.Round(CDec(g_o / g_u), 2)
         Dim res As Decimal = 0
         ' The ^ operator works in Double, so the expression is evaluated as Double and converted
         ' back to Decimal on assignment. An F3 of 1 makes 1 - F3 zero, and the Decimal division
@@ -409,9 +409,9 @@ Partial Public Class VentCalc12
     End Function
     Private Function for_2(ByVal s_p As Long, ByVal s_o As Long, ByVal s_u As Long, ByVal g_o As Long, ByVal g_u As Long) As Decimal
 
-        Dim F1 As Decimal = Decimal.Round(s_p / s_u, 2)
-        Dim F2 As Decimal = Decimal.Round(s_o / s_u, 2)
-        Dim F3 As Decimal = Decimal.Round(g_o / g_u, 2)
+        Dim F1 As Decimal = Decimal.Round(CDec(s_p / s_u), 2)
+        Dim F2 As Decimal = Decimal.Round(CDec(s_o / s_u), 2)
+        Dim F3 As Decimal = Decimal.Round(CDec(g_o / g_u), 2)
         Dim res As Decimal = 0
         ' If F2 or F3 rounds to 0, the Decimal divisions throw DivideByZeroException.
         res = (-0.7 - 6.05 * (1 - F1) ^ 3) * (F2 / F3) ^ 2 + (1.32 + 3.23 * (1 - F1) ^ 2) * F2 / F3 + (0.5 + 0.42 * F1) - 0.167 * F3 / F2
@@ -420,9 +420,9 @@ Partial Public Class VentCalc12
     End Function
     Private Function for_3(ByVal s_p As Long, ByVal s_o As Long, ByVal s_u As Long, ByVal g_o As Long, ByVal g_u As Long) As Decimal
 
-        Dim F1 As Decimal = Decimal.Round(s_p / s_u, 2)
-        Dim F2 As Decimal = Decimal.Round(s_o / s_u, 2)
-        Dim F3 As Decimal = Decimal.Round(g_o / g_u, 2)
+        Dim F1 As Decimal = Decimal.Round(CDec(s_p / s_u), 2)
+        Dim F2 As Decimal = Decimal.Round(CDec(s_o / s_u), 2)
+        Dim F3 As Decimal = Decimal.Round(CDec(g_o / g_u), 2)
         Dim res As Decimal = 0
         ' Divides by 1 - F3 and by F1. An F3 of 1, or an F1 that rounds to 0 (s_p below half a
         ' percent of s_u), throws DivideByZeroException.
@@ -433,9 +433,9 @@ Partial Public Class VentCalc12
     End Function
     Private Function for_4(ByVal s_p As Long, ByVal s_o As Long, ByVal s_u As Long, ByVal g_o As Long, ByVal g_u As Long) As Decimal
 
-        Dim F1 As Decimal = Decimal.Round(s_p / s_u, 2)
-        Dim F2 As Decimal = Decimal.Round(s_o / s_u, 2)
-        Dim F3 As Decimal = Decimal.Round(g_o / g_u, 2)
+        Dim F1 As Decimal = Decimal.Round(CDec(s_p / s_u), 2)
+        Dim F2 As Decimal = Decimal.Round(CDec(s_o / s_u), 2)
+        Dim F3 As Decimal = Decimal.Round(CDec(g_o / g_u), 2)
         Dim res As Decimal = 0
         res = (F2 / F3) ^ 2 - 0.58 * (F2 / F3) + 0.54 + 0.025 * (F3 / F2)
         res = Decimal.Round(res, 2)
@@ -443,9 +443,9 @@ Partial Public Class VentCalc12
     End Function
     Private Function for_5(ByVal s_p As Long, ByVal s_o As Long, ByVal s_u As Long, ByVal g_o As Long, ByVal g_u As Long) As Decimal
 
-        Dim F1 As Decimal = Decimal.Round(s_p / s_u, 2)
-        Dim F2 As Decimal = Decimal.Round(s_o / s_u, 2)
-        Dim F3 As Decimal = Decimal.Round(g_o / g_u, 2)
+        Dim F1 As Decimal = Decimal.Round(CDec(s_p / s_u), 2)
+        Dim F2 As Decimal = Decimal.Round(CDec(s_o / s_u), 2)
+        Dim F3 As Decimal = Decimal.Round(CDec(g_o / g_u), 2)
         Dim res As Decimal = 0
         res = (0.2 * F3 - 0.5 * (F1 / F2) ^ (1 / 3)) * (F2 / F3) ^ 2 + 3.5 * (F1 * F2) / (F1 + F2) ^ 2
         res = Decimal.Round(res, 2)
@@ -453,9 +453,9 @@ Partial Public Class VentCalc12
     End Function
     Private Function for_6(ByVal s_p As Long, ByVal s_o As Long, ByVal s_u As Long, ByVal g_o As Long, ByVal g_u As Long) As Decimal
 
-        Dim F1 As Decimal = Decimal.Round(s_p / s_u, 2)
-        Dim F2 As Decimal = Decimal.Round(s_o / s_u, 2)
-        Dim F3 As Decimal = Decimal.Round(g_o / g_u, 2)
+        Dim F1 As Decimal = Decimal.Round(CDec(s_p / s_u), 2)
+        Dim F2 As Decimal = Decimal.Round(CDec(s_o / s_u), 2)
+        Dim F3 As Decimal = Decimal.Round(CDec(g_o / g_u), 2)
         Dim res As Decimal = 0
         res = (F2 / F3) ^ 2 - 1.25 * F2 / F3 + 1.03 - 0.083 * F3 / F2
         res = Decimal.Round(res, 2)
@@ -463,9 +463,9 @@ Partial Public Class VentCalc12
     End Function
     Private Function for_7(ByVal s_p As Long, ByVal s_o As Long, ByVal s_u As Long, ByVal g_o As Long, ByVal g_u As Long) As Decimal
 
-        Dim F1 As Decimal = Decimal.Round(s_p / s_u, 2)
-        Dim F2 As Decimal = Decimal.Round(s_o / s_u, 2)
-        Dim F3 As Decimal = Decimal.Round(g_o / g_u, 2)
+        Dim F1 As Decimal = Decimal.Round(CDec(s_p / s_u), 2)
+        Dim F2 As Decimal = Decimal.Round(CDec(s_o / s_u), 2)
+        Dim F3 As Decimal = Decimal.Round(CDec(g_o / g_u), 2)
         Dim res As Decimal = 0
         res = (1 - F1 ^ 0.5 + 0.5 * F3 + 0.05) * ((1.5 + ((1 / (2 * F2) - 1) * F3) - ((F1 + F2) * F3) ^ 0.5)) * (F1 / (1 - F3)) ^ 2
         res = Decimal.Round(res, 2)
@@ -473,9 +473,9 @@ Partial Public Class VentCalc12
     End Function
     Private Function for_8(ByVal s_p As Long, ByVal s_o As Long, ByVal s_u As Long, ByVal g_o As Long, ByVal g_u As Long) As Decimal
 
-        Dim F1 As Decimal = Decimal.Round(s_p / s_u, 2)
-        Dim F2 As Decimal = Decimal.Round(s_o / s_u, 2)
-        Dim F3 As Decimal = Decimal.Round(g_o / g_u, 2)
+        Dim F1 As Decimal = Decimal.Round(CDec(s_p / s_u), 2)
+        Dim F2 As Decimal = Decimal.Round(CDec(s_o / s_u), 2)
+        Dim F3 As Decimal = Decimal.Round(CDec(g_o / g_u), 2)
         Dim res As Decimal = 0
         res = (-0.5 * (F1 / F2) + 4.1 * (F1 / F2) ^ 1.25 * F3 ^ 1.5 * (F1 + F2) ^ (-2 * (1 - 0.15 / F3 * (F1 / F2) ^ 0.5))) * (F2 / F3) ^ 2
         res = Decimal.Round(res, 2)
@@ -483,9 +483,9 @@ Partial Public Class VentCalc12
     End Function
     Private Function for_9(ByVal s_p As Long, ByVal s_o As Long, ByVal s_u As Long, ByVal g_o As Long, ByVal g_u As Long) As Decimal
 
-        Dim F1 As Decimal = Decimal.Round(s_p / s_u, 2)
-        Dim F2 As Decimal = Decimal.Round(s_o / s_u, 2)
-        Dim F3 As Decimal = Decimal.Round(g_o / g_u, 2)
+        Dim F1 As Decimal = Decimal.Round(CDec(s_p / s_u), 2)
+        Dim F2 As Decimal = Decimal.Round(CDec(s_o / s_u), 2)
+        Dim F3 As Decimal = Decimal.Round(CDec(g_o / g_u), 2)
         Dim res As Decimal = 0
         res = (F2 / F3) ^ 2 - 0.42 * (F2 / F3) + 0.81 - 0.06 * (F3 / F2) ^ 2
         res = Decimal.Round(res, 2)
@@ -493,9 +493,9 @@ Partial Public Class VentCalc12
     End Function
     Private Function for_10(ByVal s_p As Long, ByVal s_o As Long, ByVal s_u As Long, ByVal g_o As Long, ByVal g_u As Long) As Decimal
 
-        Dim F1 As Decimal = Decimal.Round(s_p / s_u, 2)
-        Dim F2 As Decimal = Decimal.Round(s_o / s_u, 2)
-        Dim F3 As Decimal = Decimal.Round(g_o / g_u, 2)
+        Dim F1 As Decimal = Decimal.Round(CDec(s_p / s_u), 2)
+        Dim F2 As Decimal = Decimal.Round(CDec(s_o / s_u), 2)
+        Dim F3 As Decimal = Decimal.Round(CDec(g_o / g_u), 2)
         Dim res As Decimal = 0
         res = (F2 / F3) ^ 2 - 1.24 * (F2 / F3) + 0.74 - 0.033 * (F3 / F2)
         res = Decimal.Round(res, 2)
@@ -507,12 +507,12 @@ Partial Public Class VentCalc12
         ' (1.07·2.718 − 1)² ≈ 3.643, and the result is 0.91. b/h uses floating division, so an h
         ' of 0 gives a non-finite value and the rounding throws OverflowException.
         ops_90 = 0.25 * (b / h) ^ 0.25 * (1.07 * 2.7182818 ^ (2 / ((2 * r) / b + 1)) - 1) ^ 2
-        ops_90 = Decimal.Round(ops_90, 2)
+        ops_90 = Decimal.Round(CDec(ops_90), 2)
     End Function
     Private Function ops_45(ByVal b As Integer, ByVal h As Integer, ByVal r As Integer) As Double
         ' Same as ops_90 with 0.171 in place of 0.25. The same inputs give 0.62.
         ops_45 = 0.171 * (b / h) ^ 0.25 * (1.07 * 2.7182818 ^ (2 / ((2 * r) / b + 1)) - 1) ^ 2
-        ops_45 = Decimal.Round(ops_45, 2)
+        ops_45 = Decimal.Round(CDec(ops_45), 2)
     End Function
     Private Function oks_90() As Double
         oks_90 = 0.35
