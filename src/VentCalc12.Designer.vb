@@ -110,17 +110,119 @@ Partial Class VentCalc12
         Me.sel_neisp = New System.Windows.Forms.Button()
         Me.nestandart = New System.Windows.Forms.TextBox()
         Me.add_nest = New System.Windows.Forms.Button()
+        Me.B0 = New System.Windows.Forms.Button()
+        Me.B1 = New System.Windows.Forms.Button()
+        Me.B2 = New System.Windows.Forms.Button()
+        Me.B3 = New System.Windows.Forms.Button()
+        Me.B4 = New System.Windows.Forms.Button()
+        Me.B5 = New System.Windows.Forms.Button()
+        Me.B6 = New System.Windows.Forms.Button()
+        Me.B7 = New System.Windows.Forms.Button()
+        Me.B8 = New System.Windows.Forms.Button()
+        Me.B9 = New System.Windows.Forms.Button()
+        Me.B10 = New System.Windows.Forms.Button()
+        Me.B11 = New System.Windows.Forms.Button()
+        Me.B12 = New System.Windows.Forms.Button()
+        Me.B13 = New System.Windows.Forms.Button()
+        Me.B14 = New System.Windows.Forms.Button()
+        Me.B15 = New System.Windows.Forms.Button()
+        Me.B16 = New System.Windows.Forms.Button()
+        Me.B17 = New System.Windows.Forms.Button()
+        Me.B18 = New System.Windows.Forms.Button()
+        Me.B19 = New System.Windows.Forms.Button()
+        Me.B20 = New System.Windows.Forms.Button()
+        Me.B21 = New System.Windows.Forms.Button()
+        Me.B22 = New System.Windows.Forms.Button()
+        Me.B23 = New System.Windows.Forms.Button()
+        Me.hide_bets = New System.Windows.Forms.Button()
         Me.bet_01 = New System.Windows.Forms.Panel()
         Me.bet_23 = New System.Windows.Forms.Panel()
         Me.bet_46 = New System.Windows.Forms.Panel()
         Me.bet_57 = New System.Windows.Forms.Panel()
         Me.bet_8 = New System.Windows.Forms.Panel()
+        Me.g = New System.Windows.Forms.TextBox()
+        Me.vmax = New System.Windows.Forms.TextBox()
+        Me.t = New System.Windows.Forms.TextBox()
         Me.ComboBox1 = New System.Windows.Forms.ComboBox()
         Me.ComboBox2 = New System.Windows.Forms.ComboBox()
+        Me.sum = New System.Windows.Forms.TextBox()
+        Me.L = New System.Windows.Forms.TextBox()
+        Me.podbor = New System.Windows.Forms.Button()
+        Me.raschet = New System.Windows.Forms.Button()
+        Me.toCAD = New System.Windows.Forms.Button()
+        Me.srasch = New System.Windows.Forms.TextBox()
+        Me.s = New System.Windows.Forms.TextBox()
+        Me.v = New System.Windows.Forms.TextBox()
+        Me.d = New System.Windows.Forms.TextBox()
+        Me.sh = New System.Windows.Forms.TextBox()
+        Me.p = New System.Windows.Forms.TextBox()
+        Me.nu = New System.Windows.Forms.TextBox()
+        Me.z = New System.Windows.Forms.TextBox()
+        Me.ru = New System.Windows.Forms.TextBox()
+        Me.mes = New System.Windows.Forms.TextBox()
+        Me.tren = New System.Windows.Forms.TextBox()
+        Me.final = New System.Windows.Forms.TextBox()
+        Me.LV = New System.Windows.Forms.Label()
+        Me.g_dk = New System.Windows.Forms.TextBox()
+        Me.t_dk = New System.Windows.Forms.TextBox()
+        Me.vmax_dk_a = New System.Windows.Forms.TextBox()
         Me.ComboBox3 = New System.Windows.Forms.ComboBox()
+        Me.podbor_dk_a = New System.Windows.Forms.Button()
+        Me.srasch_dk_a = New System.Windows.Forms.TextBox()
+        Me.s_dk_a = New System.Windows.Forms.TextBox()
+        Me.v_dk_a = New System.Windows.Forms.TextBox()
+        Me.z_dk_k = New System.Windows.Forms.TextBox()
+        Me.vmax_dk_b = New System.Windows.Forms.TextBox()
         Me.ComboBox4 = New System.Windows.Forms.ComboBox()
+        Me.podbor_dk_b = New System.Windows.Forms.Button()
+        Me.srasch_dk_b = New System.Windows.Forms.TextBox()
+        Me.s_dk_b = New System.Windows.Forms.TextBox()
+        Me.v_dk_b = New System.Windows.Forms.TextBox()
+        Me.z_dk_d = New System.Windows.Forms.TextBox()
+        Me.kms_dk_k = New System.Windows.Forms.TextBox()
+        Me.mes_dk_k = New System.Windows.Forms.TextBox()
+        Me.kms_dk_d = New System.Windows.Forms.TextBox()
+        Me.mes_dk_d = New System.Windows.Forms.TextBox()
+        Me.raschet_dk = New System.Windows.Forms.Button()
+        Me.LPK = New System.Windows.Forms.Label()
+        Me.LPD = New System.Windows.Forms.Label()
+        Me.g_po = New System.Windows.Forms.TextBox()
+        Me.vmax_po = New System.Windows.Forms.TextBox()
+        Me.t_po = New System.Windows.Forms.TextBox()
         Me.ComboBox5 = New System.Windows.Forms.ComboBox()
+        Me.podbor_op = New System.Windows.Forms.Button()
+        Me.srasch_po = New System.Windows.Forms.TextBox()
+        Me.s_po = New System.Windows.Forms.TextBox()
+        Me.v_po = New System.Windows.Forms.TextBox()
+        Me.z_po = New System.Windows.Forms.TextBox()
+        Me.B_PO90 = New System.Windows.Forms.ComboBox()
+        Me.H_PO90 = New System.Windows.Forms.TextBox()
+        Me.R_PO90 = New System.Windows.Forms.TextBox()
+        Me.kms_po90 = New System.Windows.Forms.TextBox()
+        Me.mes_po90 = New System.Windows.Forms.TextBox()
+        Me.raschet_po90 = New System.Windows.Forms.Button()
+        Me.B_PO45 = New System.Windows.Forms.ComboBox()
+        Me.H_PO45 = New System.Windows.Forms.TextBox()
+        Me.R_PO45 = New System.Windows.Forms.TextBox()
+        Me.kms_po45 = New System.Windows.Forms.TextBox()
+        Me.mes_po45 = New System.Windows.Forms.TextBox()
+        Me.raschet_po45 = New System.Windows.Forms.Button()
+        Me.g_ko = New System.Windows.Forms.TextBox()
+        Me.vmax_ko = New System.Windows.Forms.TextBox()
+        Me.t_ko = New System.Windows.Forms.TextBox()
         Me.ComboBox6 = New System.Windows.Forms.ComboBox()
+        Me.podbor_ko = New System.Windows.Forms.Button()
+        Me.srasch_ko = New System.Windows.Forms.TextBox()
+        Me.s_ko = New System.Windows.Forms.TextBox()
+        Me.v_ko = New System.Windows.Forms.TextBox()
+        Me.z_ko = New System.Windows.Forms.TextBox()
+        Me.D_ko90 = New System.Windows.Forms.TextBox()
+        Me.kms_ko90 = New System.Windows.Forms.TextBox()
+        Me.mes_ko90 = New System.Windows.Forms.TextBox()
+        Me.D_ko45 = New System.Windows.Forms.TextBox()
+        Me.kms_ko45 = New System.Windows.Forms.TextBox()
+        Me.mes_ko45 = New System.Windows.Forms.TextBox()
+        Me.raschet_ko9045 = New System.Windows.Forms.Button()
         Me.X_Combo_A = New System.Windows.Forms.ComboBox()
         Me.X_Combo_B = New System.Windows.Forms.ComboBox()
         Me.X_Combo_C = New System.Windows.Forms.ComboBox()
@@ -226,6 +328,31 @@ Partial Class VentCalc12
         '
         'alef_main_gr
         '
+        Me.alef_main_gr.Controls.Add(Me.B0)
+        Me.alef_main_gr.Controls.Add(Me.B1)
+        Me.alef_main_gr.Controls.Add(Me.B2)
+        Me.alef_main_gr.Controls.Add(Me.B3)
+        Me.alef_main_gr.Controls.Add(Me.B4)
+        Me.alef_main_gr.Controls.Add(Me.B5)
+        Me.alef_main_gr.Controls.Add(Me.B6)
+        Me.alef_main_gr.Controls.Add(Me.B7)
+        Me.alef_main_gr.Controls.Add(Me.B8)
+        Me.alef_main_gr.Controls.Add(Me.B9)
+        Me.alef_main_gr.Controls.Add(Me.B10)
+        Me.alef_main_gr.Controls.Add(Me.B11)
+        Me.alef_main_gr.Controls.Add(Me.B12)
+        Me.alef_main_gr.Controls.Add(Me.B13)
+        Me.alef_main_gr.Controls.Add(Me.B14)
+        Me.alef_main_gr.Controls.Add(Me.B15)
+        Me.alef_main_gr.Controls.Add(Me.B16)
+        Me.alef_main_gr.Controls.Add(Me.B17)
+        Me.alef_main_gr.Controls.Add(Me.B18)
+        Me.alef_main_gr.Controls.Add(Me.B19)
+        Me.alef_main_gr.Controls.Add(Me.B20)
+        Me.alef_main_gr.Controls.Add(Me.B21)
+        Me.alef_main_gr.Controls.Add(Me.B22)
+        Me.alef_main_gr.Controls.Add(Me.B23)
+        Me.alef_main_gr.Controls.Add(Me.hide_bets)
         Me.alef_main_gr.Controls.Add(Me.bet_01)
         Me.alef_main_gr.Controls.Add(Me.bet_23)
         Me.alef_main_gr.Controls.Add(Me.bet_46)
@@ -353,29 +480,256 @@ Partial Class VentCalc12
         Me.add_nest.Size = New System.Drawing.Size(140, 28)
         Me.add_nest.Text = "Добавить"
         '
+        'B0
+        '
+        Me.B0.Location = New System.Drawing.Point(4, 2)
+        Me.B0.Size = New System.Drawing.Size(56, 30)
+        Me.B0.Text = "Ø"
+        '
+        'B1
+        '
+        Me.B1.Location = New System.Drawing.Point(62, 2)
+        Me.B1.Size = New System.Drawing.Size(56, 30)
+        Me.B1.Text = "□"
+        '
+        'B2
+        '
+        Me.B2.Location = New System.Drawing.Point(120, 2)
+        Me.B2.Size = New System.Drawing.Size(56, 30)
+        Me.B2.Text = "Ø ДК"
+        '
+        'B3
+        '
+        Me.B3.Location = New System.Drawing.Point(178, 2)
+        Me.B3.Size = New System.Drawing.Size(56, 30)
+        Me.B3.Text = "□ ДК"
+        '
+        'B4
+        '
+        Me.B4.Location = New System.Drawing.Point(236, 2)
+        Me.B4.Size = New System.Drawing.Size(56, 30)
+        Me.B4.Text = "□ 90°"
+        '
+        'B5
+        '
+        Me.B5.Location = New System.Drawing.Point(294, 2)
+        Me.B5.Size = New System.Drawing.Size(56, 30)
+        Me.B5.Text = "Ø 90°"
+        '
+        'B6
+        '
+        Me.B6.Location = New System.Drawing.Point(352, 2)
+        Me.B6.Size = New System.Drawing.Size(56, 30)
+        Me.B6.Text = "□ 45°"
+        '
+        'B7
+        '
+        Me.B7.Location = New System.Drawing.Point(410, 2)
+        Me.B7.Size = New System.Drawing.Size(56, 30)
+        Me.B7.Text = "Ø 45°"
+        '
+        'B8
+        '
+        Me.B8.Location = New System.Drawing.Point(468, 2)
+        Me.B8.Size = New System.Drawing.Size(56, 30)
+        Me.B8.Text = "Ø1 а"
+        '
+        'B9
+        '
+        Me.B9.Location = New System.Drawing.Point(526, 2)
+        Me.B9.Size = New System.Drawing.Size(56, 30)
+        Me.B9.Text = "Ø1 б"
+        '
+        'B10
+        '
+        Me.B10.Location = New System.Drawing.Point(584, 2)
+        Me.B10.Size = New System.Drawing.Size(56, 30)
+        Me.B10.Text = "Ø1 в"
+        '
+        'B11
+        '
+        Me.B11.Location = New System.Drawing.Point(642, 2)
+        Me.B11.Size = New System.Drawing.Size(56, 30)
+        Me.B11.Text = "Ø1 г"
+        '
+        'B12
+        '
+        Me.B12.Location = New System.Drawing.Point(4, 34)
+        Me.B12.Size = New System.Drawing.Size(56, 30)
+        Me.B12.Text = "Ø2 д"
+        '
+        'B13
+        '
+        Me.B13.Location = New System.Drawing.Point(62, 34)
+        Me.B13.Size = New System.Drawing.Size(56, 30)
+        Me.B13.Text = "Ø2 е"
+        '
+        'B14
+        '
+        Me.B14.Location = New System.Drawing.Point(120, 34)
+        Me.B14.Size = New System.Drawing.Size(56, 30)
+        Me.B14.Text = "Ø2 ж"
+        '
+        'B15
+        '
+        Me.B15.Location = New System.Drawing.Point(178, 34)
+        Me.B15.Size = New System.Drawing.Size(56, 30)
+        Me.B15.Text = "Ø2 и"
+        '
+        'B16
+        '
+        Me.B16.Location = New System.Drawing.Point(236, 34)
+        Me.B16.Size = New System.Drawing.Size(56, 30)
+        Me.B16.Text = "□1 а"
+        '
+        'B17
+        '
+        Me.B17.Location = New System.Drawing.Point(294, 34)
+        Me.B17.Size = New System.Drawing.Size(56, 30)
+        Me.B17.Text = "□1 б"
+        '
+        'B18
+        '
+        Me.B18.Location = New System.Drawing.Point(352, 34)
+        Me.B18.Size = New System.Drawing.Size(56, 30)
+        Me.B18.Text = "□1 г"
+        '
+        'B19
+        '
+        Me.B19.Location = New System.Drawing.Point(410, 34)
+        Me.B19.Size = New System.Drawing.Size(56, 30)
+        Me.B19.Text = "□1 д"
+        '
+        'B20
+        '
+        Me.B20.Location = New System.Drawing.Point(468, 34)
+        Me.B20.Size = New System.Drawing.Size(56, 30)
+        Me.B20.Text = "□2 ж"
+        '
+        'B21
+        '
+        Me.B21.Location = New System.Drawing.Point(526, 34)
+        Me.B21.Size = New System.Drawing.Size(56, 30)
+        Me.B21.Text = "□2 и"
+        '
+        'B22
+        '
+        Me.B22.Location = New System.Drawing.Point(584, 34)
+        Me.B22.Size = New System.Drawing.Size(56, 30)
+        Me.B22.Text = "□2 л"
+        '
+        'B23
+        '
+        Me.B23.Location = New System.Drawing.Point(642, 34)
+        Me.B23.Size = New System.Drawing.Size(56, 30)
+        Me.B23.Text = "□2 м"
+        '
+        'hide_bets
+        '
+        Me.hide_bets.Location = New System.Drawing.Point(702, 2)
+        Me.hide_bets.Size = New System.Drawing.Size(62, 62)
+        Me.hide_bets.Text = "Скрыть"
+        '
         'bet_01
         '
+        Me.bet_01.Controls.Add(Me.g)
+        Me.bet_01.Controls.Add(Me.vmax)
+        Me.bet_01.Controls.Add(Me.t)
         Me.bet_01.Controls.Add(Me.ComboBox1)
         Me.bet_01.Controls.Add(Me.ComboBox2)
+        Me.bet_01.Controls.Add(Me.sum)
+        Me.bet_01.Controls.Add(Me.L)
+        Me.bet_01.Controls.Add(Me.podbor)
+        Me.bet_01.Controls.Add(Me.raschet)
+        Me.bet_01.Controls.Add(Me.toCAD)
+        Me.bet_01.Controls.Add(Me.srasch)
+        Me.bet_01.Controls.Add(Me.s)
+        Me.bet_01.Controls.Add(Me.v)
+        Me.bet_01.Controls.Add(Me.d)
+        Me.bet_01.Controls.Add(Me.sh)
+        Me.bet_01.Controls.Add(Me.p)
+        Me.bet_01.Controls.Add(Me.nu)
+        Me.bet_01.Controls.Add(Me.z)
+        Me.bet_01.Controls.Add(Me.ru)
+        Me.bet_01.Controls.Add(Me.mes)
+        Me.bet_01.Controls.Add(Me.tren)
+        Me.bet_01.Controls.Add(Me.final)
+        Me.bet_01.Controls.Add(Me.LV)
         Me.bet_01.Location = New System.Drawing.Point(0, 66)
         Me.bet_01.Size = New System.Drawing.Size(768, 494)
         '
         'bet_23
         '
+        Me.bet_23.Controls.Add(Me.g_dk)
+        Me.bet_23.Controls.Add(Me.t_dk)
+        Me.bet_23.Controls.Add(Me.vmax_dk_a)
         Me.bet_23.Controls.Add(Me.ComboBox3)
+        Me.bet_23.Controls.Add(Me.podbor_dk_a)
+        Me.bet_23.Controls.Add(Me.srasch_dk_a)
+        Me.bet_23.Controls.Add(Me.s_dk_a)
+        Me.bet_23.Controls.Add(Me.v_dk_a)
+        Me.bet_23.Controls.Add(Me.z_dk_k)
+        Me.bet_23.Controls.Add(Me.vmax_dk_b)
         Me.bet_23.Controls.Add(Me.ComboBox4)
+        Me.bet_23.Controls.Add(Me.podbor_dk_b)
+        Me.bet_23.Controls.Add(Me.srasch_dk_b)
+        Me.bet_23.Controls.Add(Me.s_dk_b)
+        Me.bet_23.Controls.Add(Me.v_dk_b)
+        Me.bet_23.Controls.Add(Me.z_dk_d)
+        Me.bet_23.Controls.Add(Me.kms_dk_k)
+        Me.bet_23.Controls.Add(Me.mes_dk_k)
+        Me.bet_23.Controls.Add(Me.kms_dk_d)
+        Me.bet_23.Controls.Add(Me.mes_dk_d)
+        Me.bet_23.Controls.Add(Me.raschet_dk)
+        Me.bet_23.Controls.Add(Me.LPK)
+        Me.bet_23.Controls.Add(Me.LPD)
         Me.bet_23.Location = New System.Drawing.Point(0, 66)
         Me.bet_23.Size = New System.Drawing.Size(768, 494)
         '
         'bet_46
         '
+        Me.bet_46.Controls.Add(Me.g_po)
+        Me.bet_46.Controls.Add(Me.vmax_po)
+        Me.bet_46.Controls.Add(Me.t_po)
         Me.bet_46.Controls.Add(Me.ComboBox5)
+        Me.bet_46.Controls.Add(Me.podbor_op)
+        Me.bet_46.Controls.Add(Me.srasch_po)
+        Me.bet_46.Controls.Add(Me.s_po)
+        Me.bet_46.Controls.Add(Me.v_po)
+        Me.bet_46.Controls.Add(Me.z_po)
+        Me.bet_46.Controls.Add(Me.B_PO90)
+        Me.bet_46.Controls.Add(Me.H_PO90)
+        Me.bet_46.Controls.Add(Me.R_PO90)
+        Me.bet_46.Controls.Add(Me.kms_po90)
+        Me.bet_46.Controls.Add(Me.mes_po90)
+        Me.bet_46.Controls.Add(Me.raschet_po90)
+        Me.bet_46.Controls.Add(Me.B_PO45)
+        Me.bet_46.Controls.Add(Me.H_PO45)
+        Me.bet_46.Controls.Add(Me.R_PO45)
+        Me.bet_46.Controls.Add(Me.kms_po45)
+        Me.bet_46.Controls.Add(Me.mes_po45)
+        Me.bet_46.Controls.Add(Me.raschet_po45)
         Me.bet_46.Location = New System.Drawing.Point(0, 66)
         Me.bet_46.Size = New System.Drawing.Size(768, 494)
         '
         'bet_57
         '
+        Me.bet_57.Controls.Add(Me.g_ko)
+        Me.bet_57.Controls.Add(Me.vmax_ko)
+        Me.bet_57.Controls.Add(Me.t_ko)
         Me.bet_57.Controls.Add(Me.ComboBox6)
+        Me.bet_57.Controls.Add(Me.podbor_ko)
+        Me.bet_57.Controls.Add(Me.srasch_ko)
+        Me.bet_57.Controls.Add(Me.s_ko)
+        Me.bet_57.Controls.Add(Me.v_ko)
+        Me.bet_57.Controls.Add(Me.z_ko)
+        Me.bet_57.Controls.Add(Me.D_ko90)
+        Me.bet_57.Controls.Add(Me.kms_ko90)
+        Me.bet_57.Controls.Add(Me.mes_ko90)
+        Me.bet_57.Controls.Add(Me.D_ko45)
+        Me.bet_57.Controls.Add(Me.kms_ko45)
+        Me.bet_57.Controls.Add(Me.mes_ko45)
+        Me.bet_57.Controls.Add(Me.raschet_ko9045)
         Me.bet_57.Location = New System.Drawing.Point(0, 66)
         Me.bet_57.Size = New System.Drawing.Size(768, 494)
         '
@@ -388,6 +742,21 @@ Partial Class VentCalc12
         Me.bet_8.Location = New System.Drawing.Point(0, 66)
         Me.bet_8.Size = New System.Drawing.Size(768, 494)
         '
+        'g
+        '
+        Me.g.Location = New System.Drawing.Point(8, 8)
+        Me.g.Size = New System.Drawing.Size(140, 24)
+        '
+        'vmax
+        '
+        Me.vmax.Location = New System.Drawing.Point(8, 36)
+        Me.vmax.Size = New System.Drawing.Size(140, 24)
+        '
+        't
+        '
+        Me.t.Location = New System.Drawing.Point(8, 64)
+        Me.t.Size = New System.Drawing.Size(140, 24)
+        '
         'ComboBox1
         '
         Me.ComboBox1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
@@ -399,11 +768,151 @@ Partial Class VentCalc12
         Me.ComboBox2.Location = New System.Drawing.Point(8, 120)
         Me.ComboBox2.Size = New System.Drawing.Size(140, 24)
         '
+        'sum
+        '
+        Me.sum.Location = New System.Drawing.Point(8, 148)
+        Me.sum.Size = New System.Drawing.Size(140, 24)
+        '
+        'L
+        '
+        Me.L.Location = New System.Drawing.Point(8, 176)
+        Me.L.Size = New System.Drawing.Size(140, 24)
+        '
+        'podbor
+        '
+        Me.podbor.Location = New System.Drawing.Point(8, 210)
+        Me.podbor.Size = New System.Drawing.Size(140, 30)
+        Me.podbor.Text = "Подбор/расчет"
+        '
+        'raschet
+        '
+        Me.raschet.Location = New System.Drawing.Point(8, 244)
+        Me.raschet.Size = New System.Drawing.Size(140, 30)
+        Me.raschet.Text = "Только расчет"
+        '
+        'toCAD
+        '
+        Me.toCAD.Location = New System.Drawing.Point(8, 278)
+        Me.toCAD.Size = New System.Drawing.Size(140, 30)
+        Me.toCAD.Text = "в AutoCAD"
+        '
+        'srasch
+        '
+        Me.srasch.Location = New System.Drawing.Point(200, 8)
+        Me.srasch.Size = New System.Drawing.Size(120, 24)
+        '
+        's
+        '
+        Me.s.Location = New System.Drawing.Point(200, 36)
+        Me.s.Size = New System.Drawing.Size(120, 24)
+        '
+        'v
+        '
+        Me.v.Location = New System.Drawing.Point(200, 64)
+        Me.v.Size = New System.Drawing.Size(120, 24)
+        '
+        'd
+        '
+        Me.d.Location = New System.Drawing.Point(200, 92)
+        Me.d.Size = New System.Drawing.Size(120, 24)
+        '
+        'sh
+        '
+        Me.sh.Location = New System.Drawing.Point(200, 120)
+        Me.sh.Size = New System.Drawing.Size(120, 24)
+        '
+        'p
+        '
+        Me.p.Location = New System.Drawing.Point(200, 148)
+        Me.p.Size = New System.Drawing.Size(120, 24)
+        '
+        'nu
+        '
+        Me.nu.Location = New System.Drawing.Point(200, 176)
+        Me.nu.Size = New System.Drawing.Size(120, 24)
+        '
+        'z
+        '
+        Me.z.Location = New System.Drawing.Point(340, 8)
+        Me.z.Size = New System.Drawing.Size(120, 24)
+        '
+        'ru
+        '
+        Me.ru.Location = New System.Drawing.Point(340, 36)
+        Me.ru.Size = New System.Drawing.Size(120, 24)
+        '
+        'mes
+        '
+        Me.mes.Location = New System.Drawing.Point(340, 64)
+        Me.mes.Size = New System.Drawing.Size(120, 24)
+        '
+        'tren
+        '
+        Me.tren.Location = New System.Drawing.Point(340, 92)
+        Me.tren.Size = New System.Drawing.Size(120, 24)
+        '
+        'final
+        '
+        Me.final.Location = New System.Drawing.Point(340, 120)
+        Me.final.Size = New System.Drawing.Size(120, 24)
+        '
+        'LV
+        '
+        Me.LV.ImageList = Me.ImageList1
+        Me.LV.Location = New System.Drawing.Point(480, 8)
+        Me.LV.Size = New System.Drawing.Size(64, 64)
+        '
+        'g_dk
+        '
+        Me.g_dk.Location = New System.Drawing.Point(8, 8)
+        Me.g_dk.Size = New System.Drawing.Size(120, 24)
+        '
+        't_dk
+        '
+        Me.t_dk.Location = New System.Drawing.Point(8, 36)
+        Me.t_dk.Size = New System.Drawing.Size(120, 24)
+        '
+        'vmax_dk_a
+        '
+        Me.vmax_dk_a.Location = New System.Drawing.Point(8, 70)
+        Me.vmax_dk_a.Size = New System.Drawing.Size(160, 24)
+        '
         'ComboBox3
         '
         Me.ComboBox3.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ComboBox3.Location = New System.Drawing.Point(8, 98)
         Me.ComboBox3.Size = New System.Drawing.Size(160, 24)
+        '
+        'podbor_dk_a
+        '
+        Me.podbor_dk_a.Location = New System.Drawing.Point(8, 126)
+        Me.podbor_dk_a.Size = New System.Drawing.Size(160, 30)
+        Me.podbor_dk_a.Text = "Подбор"
+        '
+        'srasch_dk_a
+        '
+        Me.srasch_dk_a.Location = New System.Drawing.Point(8, 162)
+        Me.srasch_dk_a.Size = New System.Drawing.Size(160, 24)
+        '
+        's_dk_a
+        '
+        Me.s_dk_a.Location = New System.Drawing.Point(8, 190)
+        Me.s_dk_a.Size = New System.Drawing.Size(160, 24)
+        '
+        'v_dk_a
+        '
+        Me.v_dk_a.Location = New System.Drawing.Point(8, 218)
+        Me.v_dk_a.Size = New System.Drawing.Size(160, 24)
+        '
+        'z_dk_k
+        '
+        Me.z_dk_k.Location = New System.Drawing.Point(8, 246)
+        Me.z_dk_k.Size = New System.Drawing.Size(160, 24)
+        '
+        'vmax_dk_b
+        '
+        Me.vmax_dk_b.Location = New System.Drawing.Point(200, 70)
+        Me.vmax_dk_b.Size = New System.Drawing.Size(160, 24)
         '
         'ComboBox4
         '
@@ -411,17 +920,265 @@ Partial Class VentCalc12
         Me.ComboBox4.Location = New System.Drawing.Point(200, 98)
         Me.ComboBox4.Size = New System.Drawing.Size(160, 24)
         '
+        'podbor_dk_b
+        '
+        Me.podbor_dk_b.Location = New System.Drawing.Point(200, 126)
+        Me.podbor_dk_b.Size = New System.Drawing.Size(160, 30)
+        Me.podbor_dk_b.Text = "Подбор"
+        '
+        'srasch_dk_b
+        '
+        Me.srasch_dk_b.Location = New System.Drawing.Point(200, 162)
+        Me.srasch_dk_b.Size = New System.Drawing.Size(160, 24)
+        '
+        's_dk_b
+        '
+        Me.s_dk_b.Location = New System.Drawing.Point(200, 190)
+        Me.s_dk_b.Size = New System.Drawing.Size(160, 24)
+        '
+        'v_dk_b
+        '
+        Me.v_dk_b.Location = New System.Drawing.Point(200, 218)
+        Me.v_dk_b.Size = New System.Drawing.Size(160, 24)
+        '
+        'z_dk_d
+        '
+        Me.z_dk_d.Location = New System.Drawing.Point(200, 246)
+        Me.z_dk_d.Size = New System.Drawing.Size(160, 24)
+        '
+        'kms_dk_k
+        '
+        Me.kms_dk_k.Location = New System.Drawing.Point(392, 70)
+        Me.kms_dk_k.Size = New System.Drawing.Size(120, 24)
+        '
+        'mes_dk_k
+        '
+        Me.mes_dk_k.Location = New System.Drawing.Point(392, 98)
+        Me.mes_dk_k.Size = New System.Drawing.Size(120, 24)
+        '
+        'kms_dk_d
+        '
+        Me.kms_dk_d.Location = New System.Drawing.Point(392, 126)
+        Me.kms_dk_d.Size = New System.Drawing.Size(120, 24)
+        '
+        'mes_dk_d
+        '
+        Me.mes_dk_d.Location = New System.Drawing.Point(392, 154)
+        Me.mes_dk_d.Size = New System.Drawing.Size(120, 24)
+        '
+        'raschet_dk
+        '
+        Me.raschet_dk.Location = New System.Drawing.Point(392, 182)
+        Me.raschet_dk.Size = New System.Drawing.Size(120, 30)
+        Me.raschet_dk.Text = "Расчет"
+        '
+        'LPK
+        '
+        Me.LPK.ImageList = Me.ImageList1
+        Me.LPK.Location = New System.Drawing.Point(600, 8)
+        Me.LPK.Size = New System.Drawing.Size(64, 64)
+        '
+        'LPD
+        '
+        Me.LPD.ImageList = Me.ImageList1
+        Me.LPD.Location = New System.Drawing.Point(600, 80)
+        Me.LPD.Size = New System.Drawing.Size(64, 64)
+        '
+        'g_po
+        '
+        Me.g_po.Location = New System.Drawing.Point(8, 8)
+        Me.g_po.Size = New System.Drawing.Size(140, 24)
+        '
+        'vmax_po
+        '
+        Me.vmax_po.Location = New System.Drawing.Point(8, 36)
+        Me.vmax_po.Size = New System.Drawing.Size(140, 24)
+        '
+        't_po
+        '
+        Me.t_po.Location = New System.Drawing.Point(8, 64)
+        Me.t_po.Size = New System.Drawing.Size(140, 24)
+        '
         'ComboBox5
         '
         Me.ComboBox5.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ComboBox5.Location = New System.Drawing.Point(8, 92)
         Me.ComboBox5.Size = New System.Drawing.Size(140, 24)
         '
+        'podbor_op
+        '
+        Me.podbor_op.Location = New System.Drawing.Point(8, 120)
+        Me.podbor_op.Size = New System.Drawing.Size(140, 30)
+        Me.podbor_op.Text = "Подбор"
+        '
+        'srasch_po
+        '
+        Me.srasch_po.Location = New System.Drawing.Point(200, 8)
+        Me.srasch_po.Size = New System.Drawing.Size(120, 24)
+        '
+        's_po
+        '
+        Me.s_po.Location = New System.Drawing.Point(200, 36)
+        Me.s_po.Size = New System.Drawing.Size(120, 24)
+        '
+        'v_po
+        '
+        Me.v_po.Location = New System.Drawing.Point(200, 64)
+        Me.v_po.Size = New System.Drawing.Size(120, 24)
+        '
+        'z_po
+        '
+        Me.z_po.Location = New System.Drawing.Point(200, 92)
+        Me.z_po.Size = New System.Drawing.Size(120, 24)
+        '
+        'B_PO90
+        '
+        Me.B_PO90.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.B_PO90.Location = New System.Drawing.Point(392, 8)
+        Me.B_PO90.Size = New System.Drawing.Size(120, 24)
+        '
+        'H_PO90
+        '
+        Me.H_PO90.Location = New System.Drawing.Point(392, 36)
+        Me.H_PO90.Size = New System.Drawing.Size(120, 24)
+        '
+        'R_PO90
+        '
+        Me.R_PO90.Location = New System.Drawing.Point(392, 64)
+        Me.R_PO90.Size = New System.Drawing.Size(120, 24)
+        '
+        'kms_po90
+        '
+        Me.kms_po90.Location = New System.Drawing.Point(392, 92)
+        Me.kms_po90.Size = New System.Drawing.Size(120, 24)
+        '
+        'mes_po90
+        '
+        Me.mes_po90.Location = New System.Drawing.Point(392, 120)
+        Me.mes_po90.Size = New System.Drawing.Size(120, 24)
+        '
+        'raschet_po90
+        '
+        Me.raschet_po90.Location = New System.Drawing.Point(392, 148)
+        Me.raschet_po90.Size = New System.Drawing.Size(120, 30)
+        Me.raschet_po90.Text = "Расчет 90°"
+        '
+        'B_PO45
+        '
+        Me.B_PO45.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.B_PO45.Location = New System.Drawing.Point(560, 8)
+        Me.B_PO45.Size = New System.Drawing.Size(120, 24)
+        '
+        'H_PO45
+        '
+        Me.H_PO45.Location = New System.Drawing.Point(560, 36)
+        Me.H_PO45.Size = New System.Drawing.Size(120, 24)
+        '
+        'R_PO45
+        '
+        Me.R_PO45.Location = New System.Drawing.Point(560, 64)
+        Me.R_PO45.Size = New System.Drawing.Size(120, 24)
+        '
+        'kms_po45
+        '
+        Me.kms_po45.Location = New System.Drawing.Point(560, 92)
+        Me.kms_po45.Size = New System.Drawing.Size(120, 24)
+        '
+        'mes_po45
+        '
+        Me.mes_po45.Location = New System.Drawing.Point(560, 120)
+        Me.mes_po45.Size = New System.Drawing.Size(120, 24)
+        '
+        'raschet_po45
+        '
+        Me.raschet_po45.Location = New System.Drawing.Point(560, 148)
+        Me.raschet_po45.Size = New System.Drawing.Size(120, 30)
+        Me.raschet_po45.Text = "Расчет 45°"
+        '
+        'g_ko
+        '
+        Me.g_ko.Location = New System.Drawing.Point(8, 8)
+        Me.g_ko.Size = New System.Drawing.Size(140, 24)
+        '
+        'vmax_ko
+        '
+        Me.vmax_ko.Location = New System.Drawing.Point(8, 36)
+        Me.vmax_ko.Size = New System.Drawing.Size(140, 24)
+        '
+        't_ko
+        '
+        Me.t_ko.Location = New System.Drawing.Point(8, 64)
+        Me.t_ko.Size = New System.Drawing.Size(140, 24)
+        '
         'ComboBox6
         '
         Me.ComboBox6.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ComboBox6.Location = New System.Drawing.Point(8, 92)
         Me.ComboBox6.Size = New System.Drawing.Size(140, 24)
+        '
+        'podbor_ko
+        '
+        Me.podbor_ko.Location = New System.Drawing.Point(8, 120)
+        Me.podbor_ko.Size = New System.Drawing.Size(140, 30)
+        Me.podbor_ko.Text = "Подбор"
+        '
+        'srasch_ko
+        '
+        Me.srasch_ko.Location = New System.Drawing.Point(200, 8)
+        Me.srasch_ko.Size = New System.Drawing.Size(120, 24)
+        '
+        's_ko
+        '
+        Me.s_ko.Location = New System.Drawing.Point(200, 36)
+        Me.s_ko.Size = New System.Drawing.Size(120, 24)
+        '
+        'v_ko
+        '
+        Me.v_ko.Location = New System.Drawing.Point(200, 64)
+        Me.v_ko.Size = New System.Drawing.Size(120, 24)
+        '
+        'z_ko
+        '
+        Me.z_ko.Location = New System.Drawing.Point(200, 92)
+        Me.z_ko.Size = New System.Drawing.Size(120, 24)
+        '
+        'D_ko90
+        '
+        Me.D_ko90.Location = New System.Drawing.Point(392, 8)
+        Me.D_ko90.Size = New System.Drawing.Size(120, 24)
+        '
+        'kms_ko90
+        '
+        Me.kms_ko90.Location = New System.Drawing.Point(392, 36)
+        Me.kms_ko90.Size = New System.Drawing.Size(120, 24)
+        Me.kms_ko90.Text = "0,35"
+        '
+        'mes_ko90
+        '
+        Me.mes_ko90.Location = New System.Drawing.Point(392, 64)
+        Me.mes_ko90.Size = New System.Drawing.Size(120, 24)
+        '
+        'D_ko45
+        '
+        Me.D_ko45.Location = New System.Drawing.Point(560, 8)
+        Me.D_ko45.Size = New System.Drawing.Size(120, 24)
+        '
+        'kms_ko45
+        '
+        Me.kms_ko45.Location = New System.Drawing.Point(560, 36)
+        Me.kms_ko45.Size = New System.Drawing.Size(120, 24)
+        Me.kms_ko45.Text = "0,23"
+        '
+        'mes_ko45
+        '
+        Me.mes_ko45.Location = New System.Drawing.Point(560, 64)
+        Me.mes_ko45.Size = New System.Drawing.Size(120, 24)
+        '
+        'raschet_ko9045
+        '
+        Me.raschet_ko9045.Location = New System.Drawing.Point(392, 98)
+        Me.raschet_ko9045.Size = New System.Drawing.Size(288, 30)
+        Me.raschet_ko9045.Text = "Расчет"
         '
         'X_Combo_A
         '

@@ -145,7 +145,7 @@ Public Class FrameTests
     End Sub
 
     <Fact>
-    Public Sub KeyFilters_DigitsOnly_OneComma()
+    Public Sub KeyFilters_DigitsOnly_OneComma_SignToggle()
         Using p As New Prog()
             p.Click("m_k_1")
             p.Type("nestandart", "")
@@ -162,6 +162,16 @@ Public Class FrameTests
             Assert.False(p.Key("ComboBox2", ","c))
             Assert.False(p.Key("ComboBox2", "."c))
             Assert.Equal("1,5", p.Text("ComboBox2"))
+            ' The minus key toggles a leading sign; a digit typed after it drops the sign again.
+            p.Type("t", "12,5")
+            Assert.False(p.Key("t", "-"c))
+            Assert.Equal("-12,5", p.Text("t"))
+            Assert.False(p.Key("t", "-"c))
+            Assert.Equal("12,5", p.Text("t"))
+            Assert.False(p.Key("t", ","c))
+            p.Type("t", "-1")
+            Assert.True(p.Key("t", "5"c))
+            Assert.Equal("15", p.Text("t"))
         End Using
     End Sub
 
@@ -196,6 +206,10 @@ Public Class FrameTests
                     Assert.Equal(i = j, p.Shown(panels(j)))
                 Next
             Next
+            p.Click("m_k_2") : p.Click("B0")
+            Assert.True(p.Shown("bet_01"))
+            p.Click("hide_bets")
+            Assert.False(p.Shown("bet_01"))
         End Using
         Dim run = Process.Start(New ProcessStartInfo("mono", """" & New Uri(GetType(Prog).Assembly.CodeBase).LocalPath & """") With {.UseShellExecute = False, .RedirectStandardError = True})
         Dim err = run.StandardError.ReadToEnd()
