@@ -223,10 +223,64 @@ Partial Class VentCalc12
         Me.kms_ko45 = New System.Windows.Forms.TextBox()
         Me.mes_ko45 = New System.Windows.Forms.TextBox()
         Me.raschet_ko9045 = New System.Windows.Forms.Button()
+        Me.X_t = New System.Windows.Forms.TextBox()
+        Me.X_vmax = New System.Windows.Forms.TextBox()
+        Me.XXX_N = New System.Windows.Forms.Label()
+        Me.XXX_V = New System.Windows.Forms.Label()
+        Me.X_BBB = New System.Windows.Forms.Label()
+        Me.X_DDD = New System.Windows.Forms.Label()
+        Me.XN_B = New System.Windows.Forms.Label()
+        Me.XN_SB = New System.Windows.Forms.Label()
+        Me.XN_D = New System.Windows.Forms.Label()
+        Me.XN_SD = New System.Windows.Forms.Label()
+        Me.XV_B = New System.Windows.Forms.Label()
+        Me.XV_SB = New System.Windows.Forms.Label()
+        Me.XV_D = New System.Windows.Forms.Label()
+        Me.XV_SD = New System.Windows.Forms.Label()
+        Me.X_G_A = New System.Windows.Forms.TextBox()
         Me.X_Combo_A = New System.Windows.Forms.ComboBox()
+        Me.X_podb_A = New System.Windows.Forms.Button()
+        Me.X_s_A = New System.Windows.Forms.TextBox()
+        Me.X_v_A = New System.Windows.Forms.TextBox()
+        Me.X_din_A = New System.Windows.Forms.TextBox()
+        Me.X_G_B = New System.Windows.Forms.TextBox()
         Me.X_Combo_B = New System.Windows.Forms.ComboBox()
+        Me.X_podb_B = New System.Windows.Forms.Button()
+        Me.X_s_B = New System.Windows.Forms.TextBox()
+        Me.X_v_B = New System.Windows.Forms.TextBox()
+        Me.X_din_B = New System.Windows.Forms.TextBox()
+        Me.X_G_C = New System.Windows.Forms.TextBox()
         Me.X_Combo_C = New System.Windows.Forms.ComboBox()
+        Me.X_podb_C = New System.Windows.Forms.Button()
+        Me.X_s_C = New System.Windows.Forms.TextBox()
+        Me.X_v_C = New System.Windows.Forms.TextBox()
+        Me.X_din_C = New System.Windows.Forms.TextBox()
+        Me.X_G_D = New System.Windows.Forms.TextBox()
         Me.X_Combo_D = New System.Windows.Forms.ComboBox()
+        Me.X_podb_D = New System.Windows.Forms.Button()
+        Me.X_s_D = New System.Windows.Forms.TextBox()
+        Me.X_v_D = New System.Windows.Forms.TextBox()
+        Me.X_din_D = New System.Windows.Forms.TextBox()
+        Me.Podgot8 = New System.Windows.Forms.Button()
+        Me.X_kms_N_AB = New System.Windows.Forms.TextBox()
+        Me.X_mes_N_AB = New System.Windows.Forms.TextBox()
+        Me.X_ras_N_AB = New System.Windows.Forms.Button()
+        Me.X_kms_N_AC = New System.Windows.Forms.TextBox()
+        Me.X_mes_N_AC = New System.Windows.Forms.TextBox()
+        Me.X_ras_N_AC = New System.Windows.Forms.Button()
+        Me.X_kms_N_AD = New System.Windows.Forms.TextBox()
+        Me.X_mes_N_AD = New System.Windows.Forms.TextBox()
+        Me.X_ras_N_AD = New System.Windows.Forms.Button()
+        Me.X_kms_V_AB = New System.Windows.Forms.TextBox()
+        Me.X_mes_V_AB = New System.Windows.Forms.TextBox()
+        Me.X_ras_V_AB = New System.Windows.Forms.Button()
+        Me.X_kms_V_AC = New System.Windows.Forms.TextBox()
+        Me.X_mes_V_AC = New System.Windows.Forms.TextBox()
+        Me.X_ras_V_AC = New System.Windows.Forms.Button()
+        Me.X_kms_V_AD = New System.Windows.Forms.TextBox()
+        Me.X_mes_V_AD = New System.Windows.Forms.TextBox()
+        Me.X_ras_V_AD = New System.Windows.Forms.Button()
+        Me.OUTTEXT8 = New System.Windows.Forms.TextBox()
         Me.ComboBox2_VE = New System.Windows.Forms.ComboBox()
         Me.ComboBox1_VE = New System.Windows.Forms.ComboBox()
         Me.Button1 = New System.Windows.Forms.Button()
@@ -735,10 +789,64 @@ Partial Class VentCalc12
         '
         'bet_8
         '
+        Me.bet_8.Controls.Add(Me.X_t)
+        Me.bet_8.Controls.Add(Me.X_vmax)
+        Me.bet_8.Controls.Add(Me.XXX_N)
+        Me.bet_8.Controls.Add(Me.XXX_V)
+        Me.bet_8.Controls.Add(Me.X_BBB)
+        Me.bet_8.Controls.Add(Me.X_DDD)
+        Me.bet_8.Controls.Add(Me.XN_B)
+        Me.bet_8.Controls.Add(Me.XN_SB)
+        Me.bet_8.Controls.Add(Me.XN_D)
+        Me.bet_8.Controls.Add(Me.XN_SD)
+        Me.bet_8.Controls.Add(Me.XV_B)
+        Me.bet_8.Controls.Add(Me.XV_SB)
+        Me.bet_8.Controls.Add(Me.XV_D)
+        Me.bet_8.Controls.Add(Me.XV_SD)
+        Me.bet_8.Controls.Add(Me.X_G_A)
         Me.bet_8.Controls.Add(Me.X_Combo_A)
+        Me.bet_8.Controls.Add(Me.X_podb_A)
+        Me.bet_8.Controls.Add(Me.X_s_A)
+        Me.bet_8.Controls.Add(Me.X_v_A)
+        Me.bet_8.Controls.Add(Me.X_din_A)
+        Me.bet_8.Controls.Add(Me.X_G_B)
         Me.bet_8.Controls.Add(Me.X_Combo_B)
+        Me.bet_8.Controls.Add(Me.X_podb_B)
+        Me.bet_8.Controls.Add(Me.X_s_B)
+        Me.bet_8.Controls.Add(Me.X_v_B)
+        Me.bet_8.Controls.Add(Me.X_din_B)
+        Me.bet_8.Controls.Add(Me.X_G_C)
         Me.bet_8.Controls.Add(Me.X_Combo_C)
+        Me.bet_8.Controls.Add(Me.X_podb_C)
+        Me.bet_8.Controls.Add(Me.X_s_C)
+        Me.bet_8.Controls.Add(Me.X_v_C)
+        Me.bet_8.Controls.Add(Me.X_din_C)
+        Me.bet_8.Controls.Add(Me.X_G_D)
         Me.bet_8.Controls.Add(Me.X_Combo_D)
+        Me.bet_8.Controls.Add(Me.X_podb_D)
+        Me.bet_8.Controls.Add(Me.X_s_D)
+        Me.bet_8.Controls.Add(Me.X_v_D)
+        Me.bet_8.Controls.Add(Me.X_din_D)
+        Me.bet_8.Controls.Add(Me.Podgot8)
+        Me.bet_8.Controls.Add(Me.X_kms_N_AB)
+        Me.bet_8.Controls.Add(Me.X_mes_N_AB)
+        Me.bet_8.Controls.Add(Me.X_ras_N_AB)
+        Me.bet_8.Controls.Add(Me.X_kms_N_AC)
+        Me.bet_8.Controls.Add(Me.X_mes_N_AC)
+        Me.bet_8.Controls.Add(Me.X_ras_N_AC)
+        Me.bet_8.Controls.Add(Me.X_kms_N_AD)
+        Me.bet_8.Controls.Add(Me.X_mes_N_AD)
+        Me.bet_8.Controls.Add(Me.X_ras_N_AD)
+        Me.bet_8.Controls.Add(Me.X_kms_V_AB)
+        Me.bet_8.Controls.Add(Me.X_mes_V_AB)
+        Me.bet_8.Controls.Add(Me.X_ras_V_AB)
+        Me.bet_8.Controls.Add(Me.X_kms_V_AC)
+        Me.bet_8.Controls.Add(Me.X_mes_V_AC)
+        Me.bet_8.Controls.Add(Me.X_ras_V_AC)
+        Me.bet_8.Controls.Add(Me.X_kms_V_AD)
+        Me.bet_8.Controls.Add(Me.X_mes_V_AD)
+        Me.bet_8.Controls.Add(Me.X_ras_V_AD)
+        Me.bet_8.Controls.Add(Me.OUTTEXT8)
         Me.bet_8.Location = New System.Drawing.Point(0, 66)
         Me.bet_8.Size = New System.Drawing.Size(768, 494)
         '
@@ -1180,11 +1288,124 @@ Partial Class VentCalc12
         Me.raschet_ko9045.Size = New System.Drawing.Size(288, 30)
         Me.raschet_ko9045.Text = "Расчет"
         '
+        'X_t
+        '
+        Me.X_t.Location = New System.Drawing.Point(8, 8)
+        Me.X_t.Size = New System.Drawing.Size(140, 24)
+        '
+        'X_vmax
+        '
+        Me.X_vmax.Location = New System.Drawing.Point(8, 36)
+        Me.X_vmax.Size = New System.Drawing.Size(140, 24)
+        '
+        'XXX_N
+        '
+        Me.XXX_N.ImageList = Me.ImageList1
+        Me.XXX_N.Location = New System.Drawing.Point(8, 70)
+        Me.XXX_N.Size = New System.Drawing.Size(64, 64)
+        '
+        'XXX_V
+        '
+        Me.XXX_V.ImageList = Me.ImageList1
+        Me.XXX_V.Location = New System.Drawing.Point(84, 70)
+        Me.XXX_V.Size = New System.Drawing.Size(64, 64)
+        '
+        'X_BBB
+        '
+        Me.X_BBB.Location = New System.Drawing.Point(8, 140)
+        Me.X_BBB.Size = New System.Drawing.Size(20, 20)
+        Me.X_BBB.Text = "B"
+        '
+        'X_DDD
+        '
+        Me.X_DDD.Location = New System.Drawing.Point(30, 140)
+        Me.X_DDD.Size = New System.Drawing.Size(20, 20)
+        Me.X_DDD.Text = "D"
+        '
+        'XN_B
+        '
+        Me.XN_B.Location = New System.Drawing.Point(8, 160)
+        Me.XN_B.Size = New System.Drawing.Size(16, 16)
+        Me.XN_B.Text = "B"
+        '
+        'XN_SB
+        '
+        Me.XN_SB.Location = New System.Drawing.Point(26, 160)
+        Me.XN_SB.Size = New System.Drawing.Size(16, 16)
+        Me.XN_SB.Text = "b"
+        '
+        'XN_D
+        '
+        Me.XN_D.Location = New System.Drawing.Point(44, 160)
+        Me.XN_D.Size = New System.Drawing.Size(16, 16)
+        Me.XN_D.Text = "D"
+        '
+        'XN_SD
+        '
+        Me.XN_SD.Location = New System.Drawing.Point(62, 160)
+        Me.XN_SD.Size = New System.Drawing.Size(16, 16)
+        Me.XN_SD.Text = "d"
+        '
+        'XV_B
+        '
+        Me.XV_B.Location = New System.Drawing.Point(84, 160)
+        Me.XV_B.Size = New System.Drawing.Size(16, 16)
+        Me.XV_B.Text = "B"
+        '
+        'XV_SB
+        '
+        Me.XV_SB.Location = New System.Drawing.Point(102, 160)
+        Me.XV_SB.Size = New System.Drawing.Size(16, 16)
+        Me.XV_SB.Text = "b"
+        '
+        'XV_D
+        '
+        Me.XV_D.Location = New System.Drawing.Point(120, 160)
+        Me.XV_D.Size = New System.Drawing.Size(16, 16)
+        Me.XV_D.Text = "D"
+        '
+        'XV_SD
+        '
+        Me.XV_SD.Location = New System.Drawing.Point(138, 160)
+        Me.XV_SD.Size = New System.Drawing.Size(16, 16)
+        Me.XV_SD.Text = "d"
+        '
+        'X_G_A
+        '
+        Me.X_G_A.Location = New System.Drawing.Point(160, 8)
+        Me.X_G_A.Size = New System.Drawing.Size(140, 24)
+        '
         'X_Combo_A
         '
         Me.X_Combo_A.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.X_Combo_A.Location = New System.Drawing.Point(160, 36)
         Me.X_Combo_A.Size = New System.Drawing.Size(140, 24)
+        '
+        'X_podb_A
+        '
+        Me.X_podb_A.Location = New System.Drawing.Point(160, 64)
+        Me.X_podb_A.Size = New System.Drawing.Size(140, 26)
+        Me.X_podb_A.Text = "Подбор A"
+        '
+        'X_s_A
+        '
+        Me.X_s_A.Location = New System.Drawing.Point(160, 94)
+        Me.X_s_A.Size = New System.Drawing.Size(140, 24)
+        '
+        'X_v_A
+        '
+        Me.X_v_A.Location = New System.Drawing.Point(160, 122)
+        Me.X_v_A.Size = New System.Drawing.Size(140, 24)
+        '
+        'X_din_A
+        '
+        Me.X_din_A.Location = New System.Drawing.Point(160, 150)
+        Me.X_din_A.Size = New System.Drawing.Size(140, 24)
+        '
+        'X_G_B
+        '
+        Me.X_G_B.Location = New System.Drawing.Point(310, 8)
+        Me.X_G_B.Size = New System.Drawing.Size(140, 24)
         '
         'X_Combo_B
         '
@@ -1192,17 +1413,205 @@ Partial Class VentCalc12
         Me.X_Combo_B.Location = New System.Drawing.Point(310, 36)
         Me.X_Combo_B.Size = New System.Drawing.Size(140, 24)
         '
+        'X_podb_B
+        '
+        Me.X_podb_B.Location = New System.Drawing.Point(310, 64)
+        Me.X_podb_B.Size = New System.Drawing.Size(140, 26)
+        Me.X_podb_B.Text = "Подбор B"
+        '
+        'X_s_B
+        '
+        Me.X_s_B.Location = New System.Drawing.Point(310, 94)
+        Me.X_s_B.Size = New System.Drawing.Size(140, 24)
+        '
+        'X_v_B
+        '
+        Me.X_v_B.Location = New System.Drawing.Point(310, 122)
+        Me.X_v_B.Size = New System.Drawing.Size(140, 24)
+        '
+        'X_din_B
+        '
+        Me.X_din_B.Location = New System.Drawing.Point(310, 150)
+        Me.X_din_B.Size = New System.Drawing.Size(140, 24)
+        '
+        'X_G_C
+        '
+        Me.X_G_C.Location = New System.Drawing.Point(460, 8)
+        Me.X_G_C.Size = New System.Drawing.Size(140, 24)
+        '
         'X_Combo_C
         '
         Me.X_Combo_C.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.X_Combo_C.Location = New System.Drawing.Point(460, 36)
         Me.X_Combo_C.Size = New System.Drawing.Size(140, 24)
         '
+        'X_podb_C
+        '
+        Me.X_podb_C.Location = New System.Drawing.Point(460, 64)
+        Me.X_podb_C.Size = New System.Drawing.Size(140, 26)
+        Me.X_podb_C.Text = "Подбор C"
+        '
+        'X_s_C
+        '
+        Me.X_s_C.Location = New System.Drawing.Point(460, 94)
+        Me.X_s_C.Size = New System.Drawing.Size(140, 24)
+        '
+        'X_v_C
+        '
+        Me.X_v_C.Location = New System.Drawing.Point(460, 122)
+        Me.X_v_C.Size = New System.Drawing.Size(140, 24)
+        '
+        'X_din_C
+        '
+        Me.X_din_C.Location = New System.Drawing.Point(460, 150)
+        Me.X_din_C.Size = New System.Drawing.Size(140, 24)
+        '
+        'X_G_D
+        '
+        Me.X_G_D.Location = New System.Drawing.Point(610, 8)
+        Me.X_G_D.Size = New System.Drawing.Size(140, 24)
+        '
         'X_Combo_D
         '
         Me.X_Combo_D.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.X_Combo_D.Location = New System.Drawing.Point(610, 36)
         Me.X_Combo_D.Size = New System.Drawing.Size(140, 24)
+        '
+        'X_podb_D
+        '
+        Me.X_podb_D.Location = New System.Drawing.Point(610, 64)
+        Me.X_podb_D.Size = New System.Drawing.Size(140, 26)
+        Me.X_podb_D.Text = "Подбор D"
+        '
+        'X_s_D
+        '
+        Me.X_s_D.Location = New System.Drawing.Point(610, 94)
+        Me.X_s_D.Size = New System.Drawing.Size(140, 24)
+        '
+        'X_v_D
+        '
+        Me.X_v_D.Location = New System.Drawing.Point(610, 122)
+        Me.X_v_D.Size = New System.Drawing.Size(140, 24)
+        '
+        'X_din_D
+        '
+        Me.X_din_D.Location = New System.Drawing.Point(610, 150)
+        Me.X_din_D.Size = New System.Drawing.Size(140, 24)
+        '
+        'Podgot8
+        '
+        Me.Podgot8.Location = New System.Drawing.Point(8, 184)
+        Me.Podgot8.Size = New System.Drawing.Size(140, 64)
+        Me.Podgot8.Text = "Подготовка и проверка..."
+        '
+        'X_kms_N_AB
+        '
+        Me.X_kms_N_AB.Location = New System.Drawing.Point(160, 186)
+        Me.X_kms_N_AB.Size = New System.Drawing.Size(60, 24)
+        '
+        'X_mes_N_AB
+        '
+        Me.X_mes_N_AB.Location = New System.Drawing.Point(224, 186)
+        Me.X_mes_N_AB.Size = New System.Drawing.Size(60, 24)
+        '
+        'X_ras_N_AB
+        '
+        Me.X_ras_N_AB.Enabled = False
+        Me.X_ras_N_AB.Location = New System.Drawing.Point(288, 184)
+        Me.X_ras_N_AB.Size = New System.Drawing.Size(64, 28)
+        Me.X_ras_N_AB.Text = "Расчет"
+        '
+        'X_kms_N_AC
+        '
+        Me.X_kms_N_AC.Location = New System.Drawing.Point(360, 186)
+        Me.X_kms_N_AC.Size = New System.Drawing.Size(60, 24)
+        '
+        'X_mes_N_AC
+        '
+        Me.X_mes_N_AC.Location = New System.Drawing.Point(424, 186)
+        Me.X_mes_N_AC.Size = New System.Drawing.Size(60, 24)
+        '
+        'X_ras_N_AC
+        '
+        Me.X_ras_N_AC.Enabled = False
+        Me.X_ras_N_AC.Location = New System.Drawing.Point(488, 184)
+        Me.X_ras_N_AC.Size = New System.Drawing.Size(64, 28)
+        Me.X_ras_N_AC.Text = "Расчет"
+        '
+        'X_kms_N_AD
+        '
+        Me.X_kms_N_AD.Location = New System.Drawing.Point(560, 186)
+        Me.X_kms_N_AD.Size = New System.Drawing.Size(60, 24)
+        '
+        'X_mes_N_AD
+        '
+        Me.X_mes_N_AD.Location = New System.Drawing.Point(624, 186)
+        Me.X_mes_N_AD.Size = New System.Drawing.Size(60, 24)
+        '
+        'X_ras_N_AD
+        '
+        Me.X_ras_N_AD.Enabled = False
+        Me.X_ras_N_AD.Location = New System.Drawing.Point(688, 184)
+        Me.X_ras_N_AD.Size = New System.Drawing.Size(64, 28)
+        Me.X_ras_N_AD.Text = "Расчет"
+        '
+        'X_kms_V_AB
+        '
+        Me.X_kms_V_AB.Location = New System.Drawing.Point(160, 220)
+        Me.X_kms_V_AB.Size = New System.Drawing.Size(60, 24)
+        '
+        'X_mes_V_AB
+        '
+        Me.X_mes_V_AB.Location = New System.Drawing.Point(224, 220)
+        Me.X_mes_V_AB.Size = New System.Drawing.Size(60, 24)
+        '
+        'X_ras_V_AB
+        '
+        Me.X_ras_V_AB.Enabled = False
+        Me.X_ras_V_AB.Location = New System.Drawing.Point(288, 218)
+        Me.X_ras_V_AB.Size = New System.Drawing.Size(64, 28)
+        Me.X_ras_V_AB.Text = "Расчет"
+        '
+        'X_kms_V_AC
+        '
+        Me.X_kms_V_AC.Location = New System.Drawing.Point(360, 220)
+        Me.X_kms_V_AC.Size = New System.Drawing.Size(60, 24)
+        '
+        'X_mes_V_AC
+        '
+        Me.X_mes_V_AC.Location = New System.Drawing.Point(424, 220)
+        Me.X_mes_V_AC.Size = New System.Drawing.Size(60, 24)
+        '
+        'X_ras_V_AC
+        '
+        Me.X_ras_V_AC.Enabled = False
+        Me.X_ras_V_AC.Location = New System.Drawing.Point(488, 218)
+        Me.X_ras_V_AC.Size = New System.Drawing.Size(64, 28)
+        Me.X_ras_V_AC.Text = "Расчет"
+        '
+        'X_kms_V_AD
+        '
+        Me.X_kms_V_AD.Location = New System.Drawing.Point(560, 220)
+        Me.X_kms_V_AD.Size = New System.Drawing.Size(60, 24)
+        '
+        'X_mes_V_AD
+        '
+        Me.X_mes_V_AD.Location = New System.Drawing.Point(624, 220)
+        Me.X_mes_V_AD.Size = New System.Drawing.Size(60, 24)
+        '
+        'X_ras_V_AD
+        '
+        Me.X_ras_V_AD.Enabled = False
+        Me.X_ras_V_AD.Location = New System.Drawing.Point(688, 218)
+        Me.X_ras_V_AD.Size = New System.Drawing.Size(64, 28)
+        Me.X_ras_V_AD.Text = "Расчет"
+        '
+        'OUTTEXT8
+        '
+        Me.OUTTEXT8.Location = New System.Drawing.Point(8, 256)
+        Me.OUTTEXT8.Multiline = True
+        Me.OUTTEXT8.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        Me.OUTTEXT8.Size = New System.Drawing.Size(752, 230)
         '
         'ComboBox2_VE
         '
