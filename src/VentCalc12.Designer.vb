@@ -281,8 +281,37 @@ Partial Class VentCalc12
         Me.X_mes_V_AD = New System.Windows.Forms.TextBox()
         Me.X_ras_V_AD = New System.Windows.Forms.Button()
         Me.OUTTEXT8 = New System.Windows.Forms.TextBox()
+        Me.G_VE = New System.Windows.Forms.TextBox()
+        Me.t_v = New System.Windows.Forms.TextBox()
+        Me.t_n = New System.Windows.Forms.TextBox()
+        Me.k_g = New System.Windows.Forms.TextBox()
+        Me.z_g = New System.Windows.Forms.TextBox()
+        Me.z_r = New System.Windows.Forms.TextBox()
+        Me.z_o = New System.Windows.Forms.TextBox()
+        Me.L_g = New System.Windows.Forms.TextBox()
         Me.ComboBox2_VE = New System.Windows.Forms.ComboBox()
+        Me.z_v = New System.Windows.Forms.TextBox()
+        Me.z_a = New System.Windows.Forms.TextBox()
+        Me.H_v = New System.Windows.Forms.TextBox()
         Me.ComboBox1_VE = New System.Windows.Forms.ComboBox()
+        Me.PUSK = New System.Windows.Forms.Button()
+        Me.RASVE = New System.Windows.Forms.Button()
+        Me.ProgressBar1 = New System.Windows.Forms.ProgressBar()
+        Me.syst = New System.Windows.Forms.TextBox()
+        Me.grav = New System.Windows.Forms.TextBox()
+        Me.Label5_VE = New System.Windows.Forms.Label()
+        Me.KAL_L = New System.Windows.Forms.TextBox()
+        Me.KAL_tn = New System.Windows.Forms.TextBox()
+        Me.KAL_tv = New System.Windows.Forms.TextBox()
+        Me.KAL_Q = New System.Windows.Forms.TextBox()
+        Me.KAL_tg_su = New System.Windows.Forms.TextBox()
+        Me.KAL_th_su = New System.Windows.Forms.TextBox()
+        Me.KAL_G_su = New System.Windows.Forms.TextBox()
+        Me.KAL_tg_ts = New System.Windows.Forms.TextBox()
+        Me.KAL_th_ts = New System.Windows.Forms.TextBox()
+        Me.KAL_G_ts = New System.Windows.Forms.TextBox()
+        Me.KAL_diam = New System.Windows.Forms.TextBox()
+        Me.KAL_rasch = New System.Windows.Forms.Button()
         Me.Button1 = New System.Windows.Forms.Button()
         Me.LinkLabel1 = New System.Windows.Forms.LinkLabel()
         Me.Label264 = New System.Windows.Forms.Label()
@@ -417,13 +446,42 @@ Partial Class VentCalc12
         '
         'alef_ve
         '
+        Me.alef_ve.Controls.Add(Me.G_VE)
+        Me.alef_ve.Controls.Add(Me.t_v)
+        Me.alef_ve.Controls.Add(Me.t_n)
+        Me.alef_ve.Controls.Add(Me.k_g)
+        Me.alef_ve.Controls.Add(Me.z_g)
+        Me.alef_ve.Controls.Add(Me.z_r)
+        Me.alef_ve.Controls.Add(Me.z_o)
+        Me.alef_ve.Controls.Add(Me.L_g)
         Me.alef_ve.Controls.Add(Me.ComboBox2_VE)
+        Me.alef_ve.Controls.Add(Me.z_v)
+        Me.alef_ve.Controls.Add(Me.z_a)
+        Me.alef_ve.Controls.Add(Me.H_v)
         Me.alef_ve.Controls.Add(Me.ComboBox1_VE)
+        Me.alef_ve.Controls.Add(Me.PUSK)
+        Me.alef_ve.Controls.Add(Me.RASVE)
+        Me.alef_ve.Controls.Add(Me.ProgressBar1)
+        Me.alef_ve.Controls.Add(Me.syst)
+        Me.alef_ve.Controls.Add(Me.grav)
+        Me.alef_ve.Controls.Add(Me.Label5_VE)
         Me.alef_ve.Location = New System.Drawing.Point(128, 28)
         Me.alef_ve.Size = New System.Drawing.Size(768, 560)
         '
         'alef_kalor
         '
+        Me.alef_kalor.Controls.Add(Me.KAL_L)
+        Me.alef_kalor.Controls.Add(Me.KAL_tn)
+        Me.alef_kalor.Controls.Add(Me.KAL_tv)
+        Me.alef_kalor.Controls.Add(Me.KAL_Q)
+        Me.alef_kalor.Controls.Add(Me.KAL_tg_su)
+        Me.alef_kalor.Controls.Add(Me.KAL_th_su)
+        Me.alef_kalor.Controls.Add(Me.KAL_G_su)
+        Me.alef_kalor.Controls.Add(Me.KAL_tg_ts)
+        Me.alef_kalor.Controls.Add(Me.KAL_th_ts)
+        Me.alef_kalor.Controls.Add(Me.KAL_G_ts)
+        Me.alef_kalor.Controls.Add(Me.KAL_diam)
+        Me.alef_kalor.Controls.Add(Me.KAL_rasch)
         Me.alef_kalor.Location = New System.Drawing.Point(128, 28)
         Me.alef_kalor.Size = New System.Drawing.Size(768, 560)
         '
@@ -1613,17 +1671,166 @@ Partial Class VentCalc12
         Me.OUTTEXT8.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         Me.OUTTEXT8.Size = New System.Drawing.Size(752, 230)
         '
+        'G_VE
+        '
+        Me.G_VE.Location = New System.Drawing.Point(8, 8)
+        Me.G_VE.Size = New System.Drawing.Size(140, 24)
+        '
+        't_v
+        '
+        Me.t_v.Location = New System.Drawing.Point(8, 36)
+        Me.t_v.Size = New System.Drawing.Size(140, 24)
+        '
+        't_n
+        '
+        Me.t_n.Location = New System.Drawing.Point(8, 64)
+        Me.t_n.Size = New System.Drawing.Size(140, 24)
+        '
+        'k_g
+        '
+        Me.k_g.Location = New System.Drawing.Point(8, 92)
+        Me.k_g.Size = New System.Drawing.Size(140, 24)
+        '
+        'z_g
+        '
+        Me.z_g.Location = New System.Drawing.Point(8, 120)
+        Me.z_g.Size = New System.Drawing.Size(140, 24)
+        '
+        'z_r
+        '
+        Me.z_r.Location = New System.Drawing.Point(8, 148)
+        Me.z_r.Size = New System.Drawing.Size(140, 24)
+        '
+        'z_o
+        '
+        Me.z_o.Location = New System.Drawing.Point(8, 176)
+        Me.z_o.Size = New System.Drawing.Size(140, 24)
+        '
+        'L_g
+        '
+        Me.L_g.Location = New System.Drawing.Point(8, 204)
+        Me.L_g.Size = New System.Drawing.Size(140, 24)
+        '
         'ComboBox2_VE
         '
         Me.ComboBox2_VE.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ComboBox2_VE.Location = New System.Drawing.Point(8, 232)
         Me.ComboBox2_VE.Size = New System.Drawing.Size(140, 24)
         '
+        'z_v
+        '
+        Me.z_v.Location = New System.Drawing.Point(200, 8)
+        Me.z_v.Size = New System.Drawing.Size(140, 24)
+        '
+        'z_a
+        '
+        Me.z_a.Location = New System.Drawing.Point(200, 36)
+        Me.z_a.Size = New System.Drawing.Size(140, 24)
+        '
+        'H_v
+        '
+        Me.H_v.Location = New System.Drawing.Point(200, 64)
+        Me.H_v.Size = New System.Drawing.Size(140, 24)
+        '
         'ComboBox1_VE
         '
         Me.ComboBox1_VE.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ComboBox1_VE.Location = New System.Drawing.Point(200, 92)
         Me.ComboBox1_VE.Size = New System.Drawing.Size(140, 24)
+        '
+        'PUSK
+        '
+        Me.PUSK.Location = New System.Drawing.Point(200, 126)
+        Me.PUSK.Size = New System.Drawing.Size(140, 30)
+        Me.PUSK.Text = "Подбор"
+        '
+        'RASVE
+        '
+        Me.RASVE.Location = New System.Drawing.Point(200, 160)
+        Me.RASVE.Size = New System.Drawing.Size(140, 30)
+        Me.RASVE.Text = "Расчет"
+        '
+        'ProgressBar1
+        '
+        Me.ProgressBar1.Location = New System.Drawing.Point(200, 198)
+        Me.ProgressBar1.Maximum = 300
+        Me.ProgressBar1.Size = New System.Drawing.Size(300, 20)
+        '
+        'syst
+        '
+        Me.syst.Location = New System.Drawing.Point(392, 8)
+        Me.syst.Size = New System.Drawing.Size(120, 24)
+        '
+        'grav
+        '
+        Me.grav.Location = New System.Drawing.Point(392, 36)
+        Me.grav.Size = New System.Drawing.Size(120, 24)
+        '
+        'Label5_VE
+        '
+        Me.Label5_VE.Location = New System.Drawing.Point(392, 70)
+        Me.Label5_VE.Size = New System.Drawing.Size(360, 48)
+        '
+        'KAL_L
+        '
+        Me.KAL_L.Location = New System.Drawing.Point(8, 8)
+        Me.KAL_L.Size = New System.Drawing.Size(120, 24)
+        '
+        'KAL_tn
+        '
+        Me.KAL_tn.Location = New System.Drawing.Point(8, 36)
+        Me.KAL_tn.Size = New System.Drawing.Size(120, 24)
+        '
+        'KAL_tv
+        '
+        Me.KAL_tv.Location = New System.Drawing.Point(8, 64)
+        Me.KAL_tv.Size = New System.Drawing.Size(120, 24)
+        '
+        'KAL_Q
+        '
+        Me.KAL_Q.Location = New System.Drawing.Point(8, 92)
+        Me.KAL_Q.Size = New System.Drawing.Size(120, 24)
+        '
+        'KAL_tg_su
+        '
+        Me.KAL_tg_su.Location = New System.Drawing.Point(200, 8)
+        Me.KAL_tg_su.Size = New System.Drawing.Size(120, 24)
+        '
+        'KAL_th_su
+        '
+        Me.KAL_th_su.Location = New System.Drawing.Point(200, 36)
+        Me.KAL_th_su.Size = New System.Drawing.Size(120, 24)
+        '
+        'KAL_G_su
+        '
+        Me.KAL_G_su.Location = New System.Drawing.Point(200, 64)
+        Me.KAL_G_su.Size = New System.Drawing.Size(120, 24)
+        '
+        'KAL_tg_ts
+        '
+        Me.KAL_tg_ts.Location = New System.Drawing.Point(392, 8)
+        Me.KAL_tg_ts.Size = New System.Drawing.Size(120, 24)
+        '
+        'KAL_th_ts
+        '
+        Me.KAL_th_ts.Location = New System.Drawing.Point(392, 36)
+        Me.KAL_th_ts.Size = New System.Drawing.Size(120, 24)
+        '
+        'KAL_G_ts
+        '
+        Me.KAL_G_ts.Location = New System.Drawing.Point(392, 64)
+        Me.KAL_G_ts.Size = New System.Drawing.Size(120, 24)
+        '
+        'KAL_diam
+        '
+        Me.KAL_diam.Location = New System.Drawing.Point(392, 92)
+        Me.KAL_diam.Size = New System.Drawing.Size(120, 24)
+        '
+        'KAL_rasch
+        '
+        Me.KAL_rasch.Location = New System.Drawing.Point(8, 124)
+        Me.KAL_rasch.Size = New System.Drawing.Size(120, 30)
+        Me.KAL_rasch.Text = "Расчет"
         '
         'Button1
         '
