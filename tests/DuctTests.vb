@@ -1,18 +1,12 @@
 ''' <summary>Jobs 4 to 8 and 15: straight duct, label for CAD, diffuser/confuser, bends, calls for other code.</summary>
 Public Class DuctTests
 
-    Private Shared Sub Fill(ByVal p As Prog, ByVal ParamArray fields As String())
-        For i = 0 To fields.Length - 1 Step 2
-            p.Type(fields(i), fields(i + 1))
-        Next
-    End Sub
-
     <Fact>
     Public Sub StraightDuct_PicksForTheFlow_ComputesAChosenOne_TogglesRoundAndRectangular()
         Using p As New Prog()
             p.Click("m_k_2") : p.Click("B0")
             Assert.True(p.Shown("bet_01"))
-            Fill(p, "g", "1800", "vmax", "5", "t", "20", "sum", "1", "L", "10")
+            p.Type("g", "1800", "vmax", "5", "t", "20", "sum", "1", "L", "10")
             p.Click("podbor")
             ' 1800 m³/h at 5 m/s needs 100000 mm²: Ø 355 has 98980, Ø 400 has 125664.
             Assert.Equal("100000", p.Text("srasch"))
@@ -44,14 +38,14 @@ Public Class DuctTests
             p.Click("m_k_2") : p.Click("B0")
             p.Click("toCAD")
             Assert.Equal("Данные отсутствуют", Clipboard.GetText())
-            Fill(p, "g", "1800", "vmax", "5", "t", "20")
+            p.Type("g", "1800", "vmax", "5", "t", "20")
             p.Click("podbor")
             p.Click("toCAD")
             Dim label = "%%c400" & vbCrLf & "L-1800 (v=3,98м/с)"
             Assert.Equal(label, Clipboard.GetText())
             Assert.Contains(label, p.Text("Label5"))
             p.Click("B1")
-            Fill(p, "g", "1800", "vmax", "5", "t", "20")
+            p.Type("g", "1800", "vmax", "5", "t", "20")
             p.Click("podbor")
             p.Click("toCAD")
             Assert.Equal("140 x 800" & vbCrLf & "L-1800 (v=4,46м/с)", Clipboard.GetText())
@@ -63,7 +57,7 @@ Public Class DuctTests
         Using p As New Prog()
             p.Click("m_k_2") : p.Click("B2")
             Assert.True(p.Shown("bet_23"))
-            Fill(p, "g_dk", "1800", "t_dk", "20", "vmax_dk_a", "3", "vmax_dk_b", "8")
+            p.Type("g_dk", "1800", "t_dk", "20", "vmax_dk_a", "3", "vmax_dk_b", "8")
             p.Click("podbor_dk_a") : p.Click("podbor_dk_b")
             Assert.Equal("   Ø 500", p.Text("ComboBox3"))
             Assert.Equal("   Ø 315", p.Text("ComboBox4"))
@@ -87,7 +81,7 @@ Public Class DuctTests
         Using p As New Prog()
             p.Click("m_k_2") : p.Click("B4")
             Assert.True(p.Shown("bet_46"))
-            Fill(p, "g_po", "1800", "vmax_po", "5", "t_po", "20")
+            p.Type("g_po", "1800", "vmax_po", "5", "t_po", "20")
             p.Click("podbor_op")
             Assert.Equal("140 x 800", p.Text("ComboBox5"))
             Assert.Equal("12,00", p.Text("z_po"))
@@ -116,7 +110,7 @@ Public Class DuctTests
         Using p As New Prog()
             p.Click("m_k_2") : p.Click("B7")
             Assert.True(p.Shown("bet_57"))
-            Fill(p, "g_ko", "1800", "vmax_ko", "5", "t_ko", "20")
+            p.Type("g_ko", "1800", "vmax_ko", "5", "t_ko", "20")
             p.Click("podbor_ko")
             Assert.Equal("   Ø 400", p.Text("ComboBox6"))
             Assert.Equal("400", p.Text("D_ko90"))
@@ -153,7 +147,7 @@ Public Class DuctTests
     Public Sub Inputs_AreClampedAndWrittenBack()
         Using p As New Prog()
             p.Click("m_k_2") : p.Click("B0")
-            Fill(p, "g", "0", "vmax", "20", "t", "80", "ComboBox2", "", "sum", "-1", "L", "5000")
+            p.Type("g", "0", "vmax", "20", "t", "80", "ComboBox2", "", "sum", "-1", "L", "5000")
             p.Click("podbor")
             Assert.Equal("1", p.Text("g"))
             Assert.Equal("15", p.Text("vmax"))
@@ -161,12 +155,12 @@ Public Class DuctTests
             Assert.Equal("0,1", p.Text("ComboBox2"))
             Assert.Equal("0", p.Text("sum"))
             Assert.Equal("1000", p.Text("L"))
-            Fill(p, "g", "999999", "vmax", "0", "t", "-40")
+            p.Type("g", "999999", "vmax", "0", "t", "-40")
             p.Click("podbor")
             Assert.Equal("0,01", p.Text("vmax"))
             Assert.Equal("28", p.Text("g"))
             Assert.Equal("-30", p.Text("t"))
-            Fill(p, "g", "", "vmax", "", "t", "")
+            p.Type("g", "", "vmax", "", "t", "")
             p.Click("podbor")
             Assert.Equal("1", p.Text("g"))
             Assert.Equal("15", p.Text("vmax"))

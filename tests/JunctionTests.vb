@@ -4,7 +4,7 @@ Public Class JunctionTests
     Private Shared Function Junction(ByVal scheme As Integer) As Prog
         Dim p As New Prog()
         p.Click("m_k_2") : p.Click("B" & scheme)
-        p.Type("X_t", "20") : p.Type("X_vmax", "5")
+        p.Type("X_t", "20", "X_vmax", "5")
         Return p
     End Function
 
@@ -61,7 +61,7 @@ Public Class JunctionTests
             Assert.False(Enabled(p).Any(Function(b) b))
         End Using
         Using p = Junction(9)
-            p.Type("X_G_A", "1800") : p.Type("X_G_B", "1200") : p.Type("X_G_C", "600")
+            p.Type("X_G_A", "1800", "X_G_B", "1200", "X_G_C", "600")
             p.Click("Podgot8")
             Assert.Contains("К расчету представлены неверные данные!", p.Text("OUTTEXT8"))
             Assert.DoesNotContain("Проверьте расходы", p.Text("OUTTEXT8"))
@@ -110,7 +110,7 @@ Public Class JunctionTests
             p.Click("B10")
             Assert.False(p.Shown("X_BBB") Or p.Shown("X_G_B") Or p.Shown("X_ras_V_AB"))
             Assert.True(p.Shown("X_DDD") And p.Shown("X_G_D") And p.Shown("X_ras_V_AD"))
-            p.Type("X_t", "20") : p.Type("X_vmax", "5")
+            p.Type("X_t", "20", "X_vmax", "5")
             Pick(p, "A", "1800", "C", "600", "D", "1200")
             p.Click("Podgot8")
             ' With B hidden, its section is taken as A's, so Fп is 1.
@@ -121,7 +121,7 @@ Public Class JunctionTests
             Assert.Equal(11, p.C(Of Label)("XXX_N").ImageIndex)
             For Each scheme In {8, 12, 16, 20}
                 p.Click("B" & scheme)
-                p.Type("X_t", "20") : p.Type("X_vmax", "5")
+                p.Type("X_t", "20", "X_vmax", "5")
                 Pick(p, "A", "1800")
                 Assert.Equal(p.Text("X_Combo_A"), p.Text("X_Combo_B"))
                 Assert.Equal(p.Text("X_s_A"), p.Text("X_s_B"))

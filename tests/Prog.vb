@@ -21,7 +21,6 @@ Friend Class Prog
     Public Sub New(Optional ByVal fresh As Boolean = True)
         ' Mono reads the user's Templates folder from XDG_TEMPLATES_DIR where it is set.
         Environment.SetEnvironmentVariable("XDG_TEMPLATES_DIR", Home)
-        Environment.SetEnvironmentVariable("MONO_IOMAP", "all")
         Directory.CreateDirectory(Home)
         If fresh AndAlso File.Exists(Settings) Then File.Delete(Settings)
         Thread.CurrentThread.CurrentCulture = New CultureInfo("ru-RU")
@@ -43,8 +42,11 @@ Friend Class Prog
         Return Ctl(name).Text
     End Function
 
-    Public Sub Type(ByVal name As String, ByVal value As String)
-        Ctl(name).Text = value
+    ''' <summary>Types into each named control, in order: name, text, name, text...</summary>
+    Public Sub Type(ByVal ParamArray fields As String())
+        For i = 0 To fields.Length - 1 Step 2
+            Ctl(fields(i)).Text = fields(i + 1)
+        Next
     End Sub
 
     Public Sub Click(ByVal name As String)

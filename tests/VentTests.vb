@@ -4,9 +4,7 @@ Public Class VentTests
     Private Shared Function Ve() As Prog
         Dim p As New Prog()
         p.Click("m_k_3")
-        For Each f In {"G_VE", "100", "t_v", "20", "t_n", "5", "k_g", "0,1", "z_g", "1", "z_r", "0,5", "z_o", "0,5", "L_g", "5", "z_v", "1", "z_a", "1", "H_v", "10"}.Select(Function(x, i) New With {x, i}).GroupBy(Function(a) a.i \ 2)
-            p.Type(f.First().x, f.Last().x)
-        Next
+        p.Type("G_VE", "100", "t_v", "20", "t_n", "5", "k_g", "0,1", "z_g", "1", "z_r", "0,5", "z_o", "0,5", "L_g", "5", "z_v", "1", "z_a", "1", "H_v", "10")
         Return p
     End Function
 
@@ -57,9 +55,7 @@ Public Class VentTests
         Using p As New Prog()
             p.Click("m_k_4")
             Assert.True(p.Shown("alef_kalor"))
-            For Each f In {"KAL_L=1000", "KAL_tn=-25", "KAL_tv=18", "KAL_tg_su=95", "KAL_th_su=70", "KAL_tg_ts=150", "KAL_th_ts=70"}
-                p.Type(f.Split("="c)(0), f.Split("="c)(1))
-            Next
+            p.Type("KAL_L", "1000", "KAL_tn", "-25", "KAL_tv", "18", "KAL_tg_su", "95", "KAL_th_su", "70", "KAL_tg_ts", "150", "KAL_th_ts", "70")
             p.Click("KAL_rasch")
             Assert.Equal("15,5", p.Text("KAL_Q"))
             Assert.Equal("534,0", p.Text("KAL_G_su"))
@@ -72,9 +68,7 @@ Public Class VentTests
     Public Sub Heater_ClampsAreWrittenBack_BadInputGivesTheRedMessage()
         Using p As New Prog()
             p.Click("m_k_4")
-            For Each f In {"KAL_L=-5", "KAL_tn=20", "KAL_tv=10", "KAL_tg_su=40", "KAL_th_su=30", "KAL_tg_ts=250", "KAL_th_ts=300"}
-                p.Type(f.Split("="c)(0), f.Split("="c)(1))
-            Next
+            p.Type("KAL_L", "-5", "KAL_tn", "20", "KAL_tv", "10", "KAL_tg_su", "40", "KAL_th_su", "30", "KAL_tg_ts", "250", "KAL_th_ts", "300")
             p.Click("KAL_rasch")
             Assert.Equal({"100", "15", "16", "55", "40", "200", "193"},
                          {"KAL_L", "KAL_tn", "KAL_tv", "KAL_tg_su", "KAL_th_su", "KAL_tg_ts", "KAL_th_ts"}.Select(Function(n) p.Text(n)))
@@ -89,7 +83,7 @@ Public Class VentTests
             Assert.Equal("Ошибка во введенных данных!", p.Text("Label5"))
             Assert.Equal(Color.Red, p.Ctl("Label5").ForeColor)
             ' Equal supply and return temperatures leave no difference to divide by.
-            p.Type("KAL_L", "1000") : p.Type("KAL_tg_su", "70") : p.Type("KAL_th_su", "70")
+            p.Type("KAL_L", "1000", "KAL_tg_su", "70", "KAL_th_su", "70")
             Prog.Raise(p.Ctl("Label5"), "OnClick", EventArgs.Empty)
             p.Click("KAL_rasch")
             Assert.Equal("Ошибка во введенных данных!", p.Text("Label5"))
