@@ -278,7 +278,7 @@ Partial Public Class VentCalc12
         hide_bet()
         bet_46.BringToFront()
         bet_46.Show()
-        find_tips = 1
+        find_tips = 0
         create_vvs()
     End Sub
 
@@ -286,7 +286,7 @@ Partial Public Class VentCalc12
         hide_bet()
         bet_57.BringToFront()
         bet_57.Show()
-        find_tips = 0
+        find_tips = 1
         create_vvs()
     End Sub
     Private Sub B6_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles B6.Click

@@ -620,25 +620,25 @@ Partial Class VentCalc12
         '
         Me.B4.Location = New System.Drawing.Point(236, 2)
         Me.B4.Size = New System.Drawing.Size(56, 30)
-        Me.B4.Text = "□ 90°"
+        Me.B4.Text = "Ø 90°"
         '
         'B5
         '
         Me.B5.Location = New System.Drawing.Point(294, 2)
         Me.B5.Size = New System.Drawing.Size(56, 30)
-        Me.B5.Text = "Ø 90°"
+        Me.B5.Text = "□ 90°"
         '
         'B6
         '
         Me.B6.Location = New System.Drawing.Point(352, 2)
         Me.B6.Size = New System.Drawing.Size(56, 30)
-        Me.B6.Text = "□ 45°"
+        Me.B6.Text = "Ø 45°"
         '
         'B7
         '
         Me.B7.Location = New System.Drawing.Point(410, 2)
         Me.B7.Size = New System.Drawing.Size(56, 30)
-        Me.B7.Text = "Ø 45°"
+        Me.B7.Text = "□ 45°"
         '
         'B8
         '
@@ -800,48 +800,48 @@ Partial Class VentCalc12
         '
         'bet_46
         '
-        Me.bet_46.Controls.Add(Me.g_po)
-        Me.bet_46.Controls.Add(Me.vmax_po)
-        Me.bet_46.Controls.Add(Me.t_po)
-        Me.bet_46.Controls.Add(Me.ComboBox5)
-        Me.bet_46.Controls.Add(Me.podbor_op)
-        Me.bet_46.Controls.Add(Me.srasch_po)
-        Me.bet_46.Controls.Add(Me.s_po)
-        Me.bet_46.Controls.Add(Me.v_po)
-        Me.bet_46.Controls.Add(Me.z_po)
-        Me.bet_46.Controls.Add(Me.B_PO90)
-        Me.bet_46.Controls.Add(Me.H_PO90)
-        Me.bet_46.Controls.Add(Me.R_PO90)
-        Me.bet_46.Controls.Add(Me.kms_po90)
-        Me.bet_46.Controls.Add(Me.mes_po90)
-        Me.bet_46.Controls.Add(Me.raschet_po90)
-        Me.bet_46.Controls.Add(Me.B_PO45)
-        Me.bet_46.Controls.Add(Me.H_PO45)
-        Me.bet_46.Controls.Add(Me.R_PO45)
-        Me.bet_46.Controls.Add(Me.kms_po45)
-        Me.bet_46.Controls.Add(Me.mes_po45)
-        Me.bet_46.Controls.Add(Me.raschet_po45)
+        Me.bet_46.Controls.Add(Me.g_ko)
+        Me.bet_46.Controls.Add(Me.vmax_ko)
+        Me.bet_46.Controls.Add(Me.t_ko)
+        Me.bet_46.Controls.Add(Me.ComboBox6)
+        Me.bet_46.Controls.Add(Me.podbor_ko)
+        Me.bet_46.Controls.Add(Me.srasch_ko)
+        Me.bet_46.Controls.Add(Me.s_ko)
+        Me.bet_46.Controls.Add(Me.v_ko)
+        Me.bet_46.Controls.Add(Me.z_ko)
+        Me.bet_46.Controls.Add(Me.D_ko90)
+        Me.bet_46.Controls.Add(Me.kms_ko90)
+        Me.bet_46.Controls.Add(Me.mes_ko90)
+        Me.bet_46.Controls.Add(Me.D_ko45)
+        Me.bet_46.Controls.Add(Me.kms_ko45)
+        Me.bet_46.Controls.Add(Me.mes_ko45)
+        Me.bet_46.Controls.Add(Me.raschet_ko9045)
         Me.bet_46.Location = New System.Drawing.Point(0, 66)
         Me.bet_46.Size = New System.Drawing.Size(768, 494)
         '
         'bet_57
         '
-        Me.bet_57.Controls.Add(Me.g_ko)
-        Me.bet_57.Controls.Add(Me.vmax_ko)
-        Me.bet_57.Controls.Add(Me.t_ko)
-        Me.bet_57.Controls.Add(Me.ComboBox6)
-        Me.bet_57.Controls.Add(Me.podbor_ko)
-        Me.bet_57.Controls.Add(Me.srasch_ko)
-        Me.bet_57.Controls.Add(Me.s_ko)
-        Me.bet_57.Controls.Add(Me.v_ko)
-        Me.bet_57.Controls.Add(Me.z_ko)
-        Me.bet_57.Controls.Add(Me.D_ko90)
-        Me.bet_57.Controls.Add(Me.kms_ko90)
-        Me.bet_57.Controls.Add(Me.mes_ko90)
-        Me.bet_57.Controls.Add(Me.D_ko45)
-        Me.bet_57.Controls.Add(Me.kms_ko45)
-        Me.bet_57.Controls.Add(Me.mes_ko45)
-        Me.bet_57.Controls.Add(Me.raschet_ko9045)
+        Me.bet_57.Controls.Add(Me.g_po)
+        Me.bet_57.Controls.Add(Me.vmax_po)
+        Me.bet_57.Controls.Add(Me.t_po)
+        Me.bet_57.Controls.Add(Me.ComboBox5)
+        Me.bet_57.Controls.Add(Me.podbor_op)
+        Me.bet_57.Controls.Add(Me.srasch_po)
+        Me.bet_57.Controls.Add(Me.s_po)
+        Me.bet_57.Controls.Add(Me.v_po)
+        Me.bet_57.Controls.Add(Me.z_po)
+        Me.bet_57.Controls.Add(Me.B_PO90)
+        Me.bet_57.Controls.Add(Me.H_PO90)
+        Me.bet_57.Controls.Add(Me.R_PO90)
+        Me.bet_57.Controls.Add(Me.kms_po90)
+        Me.bet_57.Controls.Add(Me.mes_po90)
+        Me.bet_57.Controls.Add(Me.raschet_po90)
+        Me.bet_57.Controls.Add(Me.B_PO45)
+        Me.bet_57.Controls.Add(Me.H_PO45)
+        Me.bet_57.Controls.Add(Me.R_PO45)
+        Me.bet_57.Controls.Add(Me.kms_po45)
+        Me.bet_57.Controls.Add(Me.mes_po45)
+        Me.bet_57.Controls.Add(Me.raschet_po45)
         Me.bet_57.Location = New System.Drawing.Point(0, 66)
         Me.bet_57.Size = New System.Drawing.Size(768, 494)
         '

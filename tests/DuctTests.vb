@@ -79,8 +79,8 @@ Public Class DuctTests
     <Fact>
     Public Sub RectangularBend_SidesRadiusCoefficientsAndLosses()
         Using p As New Prog()
-            p.Click("m_k_2") : p.Click("B4")
-            Assert.True(p.Shown("bet_46"))
+            p.Click("m_k_2") : p.Click("B7")
+            Assert.True(p.Shown("bet_57"))
             p.Type("g_po", "1800", "vmax_po", "5", "t_po", "20")
             p.Click("podbor_op")
             Assert.Equal("140 x 800", p.Text("ComboBox5"))
@@ -108,8 +108,8 @@ Public Class DuctTests
     <Fact>
     Public Sub RoundBend_DiameterCoefficientsAndLosses()
         Using p As New Prog()
-            p.Click("m_k_2") : p.Click("B7")
-            Assert.True(p.Shown("bet_57"))
+            p.Click("m_k_2") : p.Click("B6")
+            Assert.True(p.Shown("bet_46"))
             p.Type("g_ko", "1800", "vmax_ko", "5", "t_ko", "20")
             p.Click("podbor_ko")
             Assert.Equal("   Ø 400", p.Text("ComboBox6"))
