@@ -351,16 +351,16 @@ Partial Public Class VentCalc12
         ' With B hidden, its flow is zeroed and its section then set to A's by the next rule, so
         ' Fп comes out exactly 1.00.
         If X_BBB.Visible = False Then X_s_B.Text = "0" : X_G_B.Text = "0"
-        ' Blank or non-numeric text reads as 0 through Val, so each field holds at least "0"
-        ' before the Long assignments below convert it.
-        If Val(X_s_A.Text) = 0 Then X_s_A.Text = "0"
-        If Val(X_s_B.Text) = 0 Then X_s_B.Text = X_s_A.Text
-        If Val(X_s_C.Text) = 0 Then X_s_C.Text = "0"
-        If Val(X_s_D.Text) = 0 Then X_s_D.Text = "0"
-        If Val(X_G_A.Text) = 0 Then X_G_A.Text = "0"
-        If Val(X_G_B.Text) = 0 Then X_G_B.Text = "0"
-        If Val(X_G_C.Text) = 0 Then X_G_C.Text = "0"
-        If Val(X_G_D.Text) = 0 Then X_G_D.Text = "0"
+        ' Blank text, text that is not a number and text that Val reads as 0 become "0", so each
+        ' field holds a number before the Long assignments below convert it.
+        If Val(X_s_A.Text) = 0 Or Not IsNumeric(X_s_A.Text) Then X_s_A.Text = "0"
+        If Val(X_s_B.Text) = 0 Or Not IsNumeric(X_s_B.Text) Then X_s_B.Text = X_s_A.Text
+        If Val(X_s_C.Text) = 0 Or Not IsNumeric(X_s_C.Text) Then X_s_C.Text = "0"
+        If Val(X_s_D.Text) = 0 Or Not IsNumeric(X_s_D.Text) Then X_s_D.Text = "0"
+        If Val(X_G_A.Text) = 0 Or Not IsNumeric(X_G_A.Text) Then X_G_A.Text = "0"
+        If Val(X_G_B.Text) = 0 Or Not IsNumeric(X_G_B.Text) Then X_G_B.Text = "0"
+        If Val(X_G_C.Text) = 0 Or Not IsNumeric(X_G_C.Text) Then X_G_C.Text = "0"
+        If Val(X_G_D.Text) = 0 Or Not IsNumeric(X_G_D.Text) Then X_G_D.Text = "0"
         eto_podbor = False
         Dim s1, s2, s3, s0 As Long
         Dim G1, G2, G0, G0d As Long
@@ -395,6 +395,7 @@ Partial Public Class VentCalc12
             End If
             Exit Sub
         End If
+        OUTTEXT8.Clear()
         If find_tips = 1 Then
             Dim hmy(3) As Short
             ' A branch with no size selected takes A's type, so only chosen sizes are compared. A

@@ -28,8 +28,7 @@ Partial Public Class VentCalc12
         g.Text = G_VE.Text
         t.Text = t_v.Text
         ComboBox2.Text = k_g.Text
-        ' TestVE only checks that these boxes are non-empty, so non-numeric text makes CDec throw
-        ' here.
+        ' TestVE has checked that these boxes hold numbers.
         sum.Text = (CDec(z_g.Text) + CDec(z_r.Text)) + CDec(z_o.Text)
         L.Text = L_g.Text
         ComboBox1.SelectedIndex = ComboBox2_VE.SelectedIndex
@@ -132,55 +131,56 @@ Partial Public Class VentCalc12
 
     End Sub
     ''' <summary>
-    ''' Returns 1 on the first failed check (empty field, t_v outside 12..40, t_n outside -50..10,
-    ''' H_v under 1, G_VE outside 10..500) and 0 otherwise. The label gets the message.
+    ''' Returns 1 on the first failed check (empty or non-numeric field, t_v outside 12..40, t_n
+    ''' outside -50..10, H_v under 1, G_VE outside 10..500) and 0 otherwise. The label gets the
+    ''' message.
     ''' </summary>
     Private Function TestVE() As Byte
 
         Dim tmp As Byte
         tmp = 0
 
-        If t_v.Text = "" Then
+        If Not IsNumeric(t_v.Text) Then
             tmp = 1
         End If
 
-        If t_n.Text = "" Then
+        If Not IsNumeric(t_n.Text) Then
             tmp = 1
         End If
 
-        If G_VE.Text = "" Then
+        If Not IsNumeric(G_VE.Text) Then
             tmp = 1
         End If
 
-        If k_g.Text = "" Then
+        If Not IsNumeric(k_g.Text) Then
             tmp = 1
         End If
 
-        If z_r.Text = "" Then
+        If Not IsNumeric(z_r.Text) Then
             tmp = 1
         End If
 
-        If z_g.Text = "" Then
+        If Not IsNumeric(z_g.Text) Then
             tmp = 1
         End If
 
-        If z_o.Text = "" Then
+        If Not IsNumeric(z_o.Text) Then
             tmp = 1
         End If
 
-        If z_v.Text = "" Then
+        If Not IsNumeric(z_v.Text) Then
             tmp = 1
         End If
 
-        If z_a.Text = "" Then
+        If Not IsNumeric(z_a.Text) Then
             tmp = 1
         End If
 
-        If L_g.Text = "" Then
+        If Not IsNumeric(L_g.Text) Then
             tmp = 1
         End If
 
-        If H_v.Text = "" Then
+        If Not IsNumeric(H_v.Text) Then
             tmp = 1
         End If
 

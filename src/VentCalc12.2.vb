@@ -60,7 +60,7 @@ Partial Public Class VentCalc12
     ''' </summary>
     Dim vv_delitel As Integer = maxmax_v
     Dim find_tips As Byte = 2
-    Dim find_sidea As Byte = 0
+    Dim find_sidea As Short = 0
     Dim eto_podbor As Boolean = False
     ''' <summary>
     ''' Like iopp1 and iopp2, these dedup arrays start with one zero element rather than empty.

@@ -185,7 +185,9 @@ Partial Public Class VentCalc12
     End Sub
 
     Private Sub add_nest_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles add_nest.Click
-        ' CDbl throws on text that is not a number. Sizes from 50 to 2000 inclusive are accepted.
+        ' Text that is not a number, empty text too, is ignored. Sizes from 50 to 2000 inclusive
+        ' are accepted.
+        If Not IsNumeric(nestandart.Text) Then Exit Sub
         If CDbl(nestandart.Text) < 50 Then Exit Sub
         If CDbl(nestandart.Text) > 2000 Then Exit Sub
         ' Looks up the typed text as the key, so a size already in the table is not added twice.

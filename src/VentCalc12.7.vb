@@ -68,7 +68,7 @@ Partial Public Class VentCalc12
     End Sub
 
     Private Function g_rasch() As Decimal
-        If g.Text = "" Then
+        If Not IsNumeric(g.Text) Then
             g.Text = 0
         End If
         g_rasch = g.Text
@@ -83,7 +83,7 @@ Partial Public Class VentCalc12
     End Function
 
     Private Function v_max_rasch() As Decimal
-        If vmax.Text = "" Then
+        If Not IsNumeric(vmax.Text) Then
             vmax.Text = "15"
         End If
         v_max_rasch = vmax.Text
@@ -101,7 +101,7 @@ Partial Public Class VentCalc12
     End Function
 
     Private Function t_rasch() As Decimal
-        If t.Text = "" Then
+        If Not IsNumeric(t.Text) Then
             t.Text = "20"
         End If
         t_rasch = t.Text
@@ -123,6 +123,7 @@ Partial Public Class VentCalc12
 
     Private Function get_indexofvoz(ByVal mode As Byte) As Decimal
         Dim i, start_ind, end_ind As Int16
+        Dim first_fit As Int16 = -1
         ' -1 stays when nothing fits. Callers pass it straight to Vozd_DT.Rows.
         get_indexofvoz = -1
         Dim s_int As Integer = s_rasch()
@@ -145,6 +146,7 @@ Partial Public Class VentCalc12
                         end_ind = Vozd_DT.Rows.Count - 1
                         For i = start_ind To end_ind
                             If poisk_s(i) >= s_int Then
+                                If first_fit = -1 Then first_fit = i
                                 If find_sidea = 0 Then
                                     get_indexofvoz = i
                                     Exit For
@@ -160,6 +162,9 @@ Partial Public Class VentCalc12
                                 End If
                             End If
                         Next
+                        ' Where no duct of that side is large enough, the first duct that fits is
+                        ' taken.
+                        If get_indexofvoz = -1 Then get_indexofvoz = first_fit
                     Case 2
                         start_ind = 0
                         end_ind = Vozd_DT.Rows.Count - 1
@@ -191,7 +196,7 @@ Partial Public Class VentCalc12
     End Function
 
     Private Function get_koef_sher() As Decimal
-        If ComboBox2.Text = "" Then
+        If Not IsNumeric(ComboBox2.Text) Then
             ComboBox2.Text = "0,1"
         End If
         get_koef_sher = ComboBox2.Text
@@ -208,7 +213,7 @@ Partial Public Class VentCalc12
     End Function
 
     Private Function sum_zeta() As Decimal
-        If sum.Text = "" Then
+        If Not IsNumeric(sum.Text) Then
             sum.Text = "0"
         End If
         sum_zeta = sum.Text
@@ -221,7 +226,7 @@ Partial Public Class VentCalc12
     End Function
 
     Private Function dlina_voz() As Decimal
-        If L.Text = "" Then
+        If Not IsNumeric(L.Text) Then
             L.Text = "0"
         End If
         dlina_voz = L.Text

@@ -52,8 +52,9 @@ Partial Public Class VentCalc12
                 c = Convert.ToInt16(keypes.KeyChar())
                 Select Case c
                     Case 48 To 57
-                        If tbo.Text.IndexOf("-"c) >= 0 Then
-                            tbo.Text = tbo.Text.Remove(tbo.Text.IndexOf("-"c), 1)
+                        ' A digit typed in front of the sign goes in after it.
+                        If tbo.Text.IndexOf("-"c) = 0 And tbo.SelectionStart = 0 And tbo.SelectionLength = 0 Then
+                            tbo.SelectionStart = 1
                         End If
                     Case 8, 13
 

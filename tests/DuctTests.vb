@@ -160,7 +160,8 @@ Public Class DuctTests
             Assert.Equal("0,01", p.Text("vmax"))
             Assert.Equal("28", p.Text("g"))
             Assert.Equal("-30", p.Text("t"))
-            p.Type("g", "", "vmax", "", "t", "")
+            ' Empty text, or a lone comma, takes the default.
+            p.Type("g", "", "vmax", ",", "t", ",")
             p.Click("podbor")
             Assert.Equal("1", p.Text("g"))
             Assert.Equal("15", p.Text("vmax"))
@@ -177,6 +178,16 @@ Public Class DuctTests
             Assert.Equal(1.165D, CDec(p.Calls("koef_n", 1.1D, 1D)))
             Assert.Equal(1.24D, CDec(p.Calls("koef_n", 1.1D, 1.5D)))
             Assert.Equal(1.082D, CDec(p.Calls("koef_n", 1.1D, 0.55D)))
+            ' At roughness 1, 1,5, 4 and 10 the factor is one table column, and it never falls as the
+            ' speed rises.
+            For Each k In {1D, 1.5D, 4D, 10D}
+                Dim last = 1D
+                For Each speed In {0.2D, 0.4D, 0.6D, 2D, 2.2D, 2.4D, 6.6D, 6.8D, 7.2D, 8D, 8.6D, 8.8D, 9D}
+                    Dim f = CDec(p.Calls("koef_n", speed, k))
+                    Assert.True(f >= last, k & " at " & speed & ": " & f & " < " & last)
+                    last = f
+                Next
+            Next
             Assert.Equal(1.204D, CDec(p.Calls("plotnost", 20D)))
             Assert.Equal(15.027D, CDec(p.Calls("vyazkost", 20D)))
             Dim expected = {0.3, 1.1, 0.32, 0.94, 0.37, 0.67, 0.26, 0.64, 1.27, 0.44}

@@ -115,7 +115,7 @@ Public Class FrameTests
             Assert.Contains("630 x 650", Items(p.C(Of ListBox)("List_isp")))
             ' The limit index moves with the new row, so it still stands at 630.
             Assert.Equal("6,3", p.Text("ogran"))
-            For Each bad In {"49", "2001", "650"}
+            For Each bad In {"49", "2001", "650", ""}
                 p.Type("nestandart", bad) : p.Click("add_nest")
             Next
             Assert.Equal(21, sizes.Items.Count)
@@ -162,7 +162,7 @@ Public Class FrameTests
             Assert.False(p.Key("ComboBox2", ","c))
             Assert.False(p.Key("ComboBox2", "."c))
             Assert.Equal("1,5", p.Text("ComboBox2"))
-            ' The minus key toggles a leading sign; a digit typed after it drops the sign again.
+            ' The minus key toggles a leading sign; a digit typed after it keeps the sign.
             p.Type("t", "12,5")
             Assert.False(p.Key("t", "-"c))
             Assert.Equal("-12,5", p.Text("t"))
@@ -171,7 +171,7 @@ Public Class FrameTests
             Assert.False(p.Key("t", ","c))
             p.Type("t", "-1")
             Assert.True(p.Key("t", "5"c))
-            Assert.Equal("15", p.Text("t"))
+            Assert.Equal("-15", p.Text("t"))
         End Using
     End Sub
 

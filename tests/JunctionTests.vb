@@ -66,6 +66,10 @@ Public Class JunctionTests
             Assert.Contains("К расчету представлены неверные данные!", p.Text("OUTTEXT8"))
             Assert.DoesNotContain("Проверьте расходы", p.Text("OUTTEXT8"))
             Assert.False(Enabled(p).Any(Function(b) b))
+            ' A flow that is not a number counts as 0.
+            p.Type("X_G_A", "18a")
+            p.Click("Podgot8")
+            Assert.EndsWith("Проверьте расходы воздуха!", p.Text("OUTTEXT8"))
         End Using
     End Sub
 
@@ -99,6 +103,11 @@ Public Class JunctionTests
             p.Click("Podgot8")
             Assert.StartsWith("*** Предупреждение ***" & vbCrLf & "Высота всех участков должна быть одинаковой!", p.Text("OUTTEXT8"))
             Assert.Contains("Расчет ответвления по ВСН 353-86", p.Text("OUTTEXT8"))
+            ' A side over 255 is kept; where no duct of that side carries the flow, the first that
+            ' fits is taken.
+            Pick(p, "A", "6000", "B", "30000")
+            Assert.Equal("355 x 1000", p.Text("X_Combo_A"))
+            Assert.Equal("1000 x 1000", p.Text("X_Combo_B"))
         End Using
     End Sub
 

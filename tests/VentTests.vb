@@ -35,6 +35,7 @@ Public Class VentTests
     Public Sub NaturalVentilation_FieldChecks()
         For Each bad In {
             New String() {"z_a", "", "Одно из полей не заполнено!"},
+            New String() {"z_g", ",", "Одно из полей не заполнено!"},
             New String() {"t_v", "11", "Проверьте внутреннюю температуру!"},
             New String() {"t_v", "41", "Проверьте внутреннюю температуру!"},
             New String() {"H_v", "0", "Высота канала меньше 1 метра!"},
