@@ -1,4 +1,0 @@
-Partial Public Class VentCalc12
-    Inherits System.Windows.Forms.Form
-
-End Class
