@@ -328,8 +328,7 @@ Partial Public Class VentCalc12
     End Sub
 
     Private Sub B15_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles B15.Click
-        ' maxmax_v equals 15, so this passes the same value as the button number.
-        vibor_formul(maxmax_v)
+        vibor_formul(15)
     End Sub
 
     Private Sub B16_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles B16.Click

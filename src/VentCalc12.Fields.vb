@@ -54,11 +54,7 @@ Partial Public Class VentCalc12
     ''' </summary>
     Dim iopp1() As Short = New Short(0) {}
     Dim iopp2() As Short = New Short(0) {}
-    ''' <summary>
-    ''' Field initializers run before the constructor body and InitializeComponent, so this copies
-    ''' maxmax_v as it stands at construction; later changes to maxmax_v do not reach vv_delitel.
-    ''' </summary>
-    Dim vv_delitel As Integer = maxmax_v
+    Dim vv_delitel As Integer = 15
     Dim find_tips As Byte = 2
     Dim find_sidea As Short = 0
     Dim eto_podbor As Boolean = False

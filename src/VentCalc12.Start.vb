@@ -203,8 +203,7 @@ Partial Public Class VentCalc12
         tbn(12, 0) = 2.6 : tbn(12, 1) = 1.29 : tbn(12, 2) = 1.4 : tbn(12, 3) = 1.73 : tbn(12, 4) = 2.14
         tbn(13, 0) = 2.8 : tbn(13, 1) = 1.31 : tbn(13, 2) = 1.42 : tbn(13, 3) = 1.75 : tbn(13, 4) = 2.17
         tbn(14, 0) = 3 : tbn(14, 1) = 1.32 : tbn(14, 2) = 1.43 : tbn(14, 3) = 1.77 : tbn(14, 4) = 2.2
-        ' maxmax_v is 15 here, so this fills row 15.
-        tbn(maxmax_v, 0) = 3.2 : tbn(maxmax_v, 1) = 1.33 : tbn(maxmax_v, 2) = 1.44 : tbn(maxmax_v, 3) = 1.79 : tbn(maxmax_v, 4) = 2.23
+        tbn(15, 0) = 3.2 : tbn(15, 1) = 1.33 : tbn(15, 2) = 1.44 : tbn(15, 3) = 1.79 : tbn(15, 4) = 2.23
         tbn(16, 0) = 3.4 : tbn(16, 1) = 1.34 : tbn(16, 2) = 1.46 : tbn(16, 3) = 1.81 : tbn(16, 4) = 2.25
         tbn(17, 0) = 3.6 : tbn(17, 1) = 1.35 : tbn(17, 2) = 1.47 : tbn(17, 3) = 1.83 : tbn(17, 4) = 2.27
         tbn(18, 0) = 3.8 : tbn(18, 1) = 1.36 : tbn(18, 2) = 1.48 : tbn(18, 3) = 1.85 : tbn(18, 4) = 2.29

@@ -84,14 +84,14 @@ Partial Public Class VentCalc12
 
     Private Function v_max_rasch() As Decimal
         If Not IsNumeric(vmax.Text) Then
-            vmax.Text = "15"
+            vmax.Text = maxmax_v
         End If
         v_max_rasch = vmax.Text
         If v_max_rasch < 0.01 Then
             v_max_rasch = 0.01
         End If
-        If v_max_rasch > 15 Then
-            v_max_rasch = 15
+        If v_max_rasch > maxmax_v Then
+            v_max_rasch = maxmax_v
         End If
     End Function
 
@@ -442,11 +442,11 @@ Partial Public Class VentCalc12
             SH_1 = 1
             SH_12 = 2
             SH_2 = 1
-            SH_23 = maxmax_v / 10
+            SH_23 = 1.5
         ElseIf sheroh >= 1.5 And sheroh < 4 Then
             SH_1 = 2
             SH_12 = 3
-            SH_2 = maxmax_v / 10
+            SH_2 = 1.5
             SH_23 = 4
         ElseIf sheroh >= 4 Then
             SH_1 = 3

@@ -24,7 +24,7 @@ Partial Public Class VentCalc12
         eto_podbor = True
 
         'Определение потерь давления на участке от вент. камеры до воздухозаборной шахты
-        vmax.Text = "15"
+        vmax.Text = maxmax_v
         g.Text = G_VE.Text
         t.Text = t_v.Text
         ComboBox2.Text = k_g.Text
