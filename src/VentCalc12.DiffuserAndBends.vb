@@ -2,8 +2,6 @@ Imports System.Math
 Partial Public Class VentCalc12
     Inherits System.Windows.Forms.Form
 
-    '--- Variables to store size
-
 
 #Region "1. Приток к ОКС.Блок Диффузор-конфузор"
     Private Sub podbor_A()
@@ -156,7 +154,7 @@ Partial Public Class VentCalc12
     Private Sub start_BHR_PO()
         Dim ot As Short
         ' определяет индексы участка
-        ot = Convert.ToInt16(get_indexOfVoz(2))
+        ot = get_indexofvoz(2)
         B_PO90.BeginUpdate() ' откл обновление выпад списка
         B_PO90.Items.Clear()
         B_PO45.Items.Clear()
@@ -179,7 +177,7 @@ Partial Public Class VentCalc12
     Private Sub rasch_BHR_PO90()
         Dim s1 As Short
         ' определяет индексы участка
-        s1 = Convert.ToInt16(get_indexOfVoz(2))
+        s1 = get_indexofvoz(2)
         ' H is always the side not chosen as B. When a equals b, the first case matches and H gets
         ' the same value.
         Select Case Me.B_PO90.SelectedItem
@@ -197,7 +195,7 @@ Partial Public Class VentCalc12
     Private Sub rasch_BHR_PO45()
         Dim s1 As Short
         ' определяет индексы участка
-        s1 = Convert.ToInt16(get_indexOfVoz(2))
+        s1 = get_indexofvoz(2)
         Select Case Me.B_PO45.SelectedItem
             Case Me.Tips_DT.Rows.Item(Me.Vozd_DT.Rows.Item(s1)("a")).Item("Тип")
                 Me.H_PO45.Text = Me.Tips_DT.Rows.Item(Me.Vozd_DT.Rows.Item(s1)("b")).Item("Тип")

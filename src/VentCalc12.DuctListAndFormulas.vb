@@ -10,29 +10,26 @@ Partial Public Class VentCalc12
         tiporazmer.EndUpdate()
     End Sub
     Private Sub Zapolnenie_li_box_rezreshennih() 'сортировка неиспользуемых значений в списках
-        ' Both maps are rebuilt on every fill. Position k of List_neisp shows row iopp1(k), and
-        ' position k of List_isp shows row iopp2(k). Sizing each to the row count is enough
+        ' Both maps are rebuilt on every fill. Position k of List_neisp shows row io_neisp(k), and
+        ' position k of List_isp shows row io_isp(k). Sizing each to the row count is enough
         ' because a row lands in at most one list.
-        ReDim iopp1((Vozd_DT.Rows.Count - 1)), iopp2((Vozd_DT.Rows.Count - 1))
+        ReDim io_neisp((Vozd_DT.Rows.Count - 1)), io_isp((Vozd_DT.Rows.Count - 1))
         List_neisp.BeginUpdate()
         List_neisp.Items.Clear()
         List_isp.BeginUpdate()
         List_isp.Items.Clear()
-        Dim usng As Object, utxt As Object
         For i As Short = 0 To (Vozd_DT.Rows.Count - 1)
-            utxt = Vozd_DT.Rows(i)("u_1")
             ' Rows whose u_1 is not True go into neither list, so the move buttons cannot reach
             ' them.
-            Select Case utxt
+            Select Case Vozd_DT.Rows(i)("u_1")
                 Case True
-                    usng = Vozd_DT.Rows(i)("u_2")
-                    Select Case usng
+                    Select Case Vozd_DT.Rows(i)("u_2")
                         Case True
                             List_isp.Items.Add(Vozd_DT.Rows(i)("u"))
-                            iopp2(List_isp.Items.Count - 1) = i
+                            io_isp(List_isp.Items.Count - 1) = i
                         Case False
                             List_neisp.Items.Add(Vozd_DT.Rows(i)("u"))
-                            iopp1(List_neisp.Items.Count - 1) = i
+                            io_neisp(List_neisp.Items.Count - 1) = i
                     End Select
             End Select
         Next
@@ -70,13 +67,11 @@ Partial Public Class VentCalc12
         Next
     End Sub
     Private Sub varTIP_to_clb()
-        Dim ii As Object
         ' Relies on list item i being row i, which holds because Zapolnenie_ch_li_box_tiporazmerov
         ' adds items in row order. An Исп value that is neither True nor False leaves the item's
         ' state unchanged.
         For i As Short = 0 To (Tips_DT.Rows.Count - 1)
-            ii = Tips_DT.Rows(i)("Исп")
-            Select Case ii
+            Select Case Tips_DT.Rows(i)("Исп")
                 Case True
                     tiporazmer.SetItemCheckState(i, CheckState.Checked)
                 Case False
@@ -147,32 +142,32 @@ Partial Public Class VentCalc12
     End Sub
 
     Private Sub sel_isp_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles sel_isp.Click
-        ' Indices refer to List_neisp as last filled. The refill comes after the loop, so iopp1
+        ' Indices refer to List_neisp as last filled. The refill comes after the loop, so io_neisp
         ' still matches while the rows are changed.
         For Each indx In List_neisp.SelectedIndices
-            Vozd_DT.Rows(iopp1(indx))("u_2") = True
+            Vozd_DT.Rows(io_neisp(indx))("u_2") = True
         Next indx
         Zapolnenie_li_box_rezreshennih()
     End Sub
 
     Private Sub sel_neisp_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles sel_neisp.Click
         For Each indx In List_isp.SelectedIndices
-            Vozd_DT.Rows(iopp2(indx))("u_2") = False
+            Vozd_DT.Rows(io_isp(indx))("u_2") = False
         Next indx
         Zapolnenie_li_box_rezreshennih()
     End Sub
 
     Private Sub all_isp_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles all_isp.Click
-        ' iopp1 has an entry for every List_neisp position, written by the last rebuild.
+        ' io_neisp has an entry for every List_neisp position, written by the last rebuild.
         For Z As Short = 0 To (List_neisp.Items.Count - 1)
-            Vozd_DT.Rows(iopp1(Z))("u_2") = True
+            Vozd_DT.Rows(io_neisp(Z))("u_2") = True
         Next Z
         Zapolnenie_li_box_rezreshennih()
     End Sub
 
     Private Sub all_neisp_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles all_neisp.Click
         For Z As Short = 0 To (List_isp.Items.Count - 1)
-            Vozd_DT.Rows(iopp2(Z))("u_2") = False
+            Vozd_DT.Rows(io_isp(Z))("u_2") = False
         Next Z
         Zapolnenie_li_box_rezreshennih()
     End Sub
@@ -434,7 +429,6 @@ Partial Public Class VentCalc12
     End Function
     Private Function for_4(ByVal s_p As Long, ByVal s_o As Long, ByVal s_u As Long, ByVal g_o As Long, ByVal g_u As Long) As Decimal
 
-        Dim F1 As Decimal = Decimal.Round(CDec(s_p / s_u), 2)
         Dim F2 As Decimal = Decimal.Round(CDec(s_o / s_u), 2)
         Dim F3 As Decimal = Decimal.Round(CDec(g_o / g_u), 2)
         Dim res As Decimal = 0
@@ -454,7 +448,6 @@ Partial Public Class VentCalc12
     End Function
     Private Function for_6(ByVal s_p As Long, ByVal s_o As Long, ByVal s_u As Long, ByVal g_o As Long, ByVal g_u As Long) As Decimal
 
-        Dim F1 As Decimal = Decimal.Round(CDec(s_p / s_u), 2)
         Dim F2 As Decimal = Decimal.Round(CDec(s_o / s_u), 2)
         Dim F3 As Decimal = Decimal.Round(CDec(g_o / g_u), 2)
         Dim res As Decimal = 0
@@ -484,7 +477,6 @@ Partial Public Class VentCalc12
     End Function
     Private Function for_9(ByVal s_p As Long, ByVal s_o As Long, ByVal s_u As Long, ByVal g_o As Long, ByVal g_u As Long) As Decimal
 
-        Dim F1 As Decimal = Decimal.Round(CDec(s_p / s_u), 2)
         Dim F2 As Decimal = Decimal.Round(CDec(s_o / s_u), 2)
         Dim F3 As Decimal = Decimal.Round(CDec(g_o / g_u), 2)
         Dim res As Decimal = 0
@@ -494,7 +486,6 @@ Partial Public Class VentCalc12
     End Function
     Private Function for_10(ByVal s_p As Long, ByVal s_o As Long, ByVal s_u As Long, ByVal g_o As Long, ByVal g_u As Long) As Decimal
 
-        Dim F1 As Decimal = Decimal.Round(CDec(s_p / s_u), 2)
         Dim F2 As Decimal = Decimal.Round(CDec(s_o / s_u), 2)
         Dim F3 As Decimal = Decimal.Round(CDec(g_o / g_u), 2)
         Dim res As Decimal = 0

@@ -52,14 +52,14 @@ Partial Public Class VentCalc12
     ''' New Short(0) {} holds one element at index 0, so these arrays are never Nothing at start and
     ''' index 0 is always valid.
     ''' </summary>
-    Dim iopp1() As Short = New Short(0) {}
-    Dim iopp2() As Short = New Short(0) {}
+    Dim io_neisp() As Short = New Short(0) {}
+    Dim io_isp() As Short = New Short(0) {}
     Dim vv_delitel As Integer = 15
     Dim find_tips As Byte = 2
     Dim find_sidea As Short = 0
     Dim eto_podbor As Boolean = False
     ''' <summary>
-    ''' Like iopp1 and iopp2, these dedup arrays start with one zero element rather than empty.
+    ''' Like io_neisp and io_isp, these dedup arrays start with one zero element rather than empty.
     ''' </summary>
     Dim poisk_s() As Integer = New Integer(0) {} 'индексы скоростей L для  исключения дублирования
     Dim poisk_d() As Integer = New Integer(0) {} 'диаметры для  исключения дублирования

@@ -56,8 +56,6 @@ Partial Public Class VentCalc12
         Call press(1)
         eto_podbor = True
         X_Combo_D.SelectedIndex = ComboBox1.SelectedIndex
-        eto_podbor = False
-        eto_podbor = True
         X_s_D.Text = s.Text
         X_v_D.Text = v.Text
         X_G_D.Text = g.Text
@@ -250,97 +248,97 @@ Partial Public Class VentCalc12
     ''' times a dynamic pressure.
     ''' </summary>
     Private Sub X_ras_N_AB_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles X_ras_N_AB.Click
-        Dim ppp As Long
-        Dim qqq As Long
-        Dim i As Long
+        Dim s_p As Long
+        Dim s_o As Long
+        Dim s_u As Long
         Dim G1 As Long
         Dim G0 As Long
         ' CLng throws on empty text. These buttons become enabled only after testelement has
         ' filled every field with at least "0".
-        ppp = CLng(X_s_B.Text)
-        qqq = CLng(X_s_C.Text)
-        i = CLng(X_s_A.Text)
+        s_p = CLng(X_s_B.Text)
+        s_o = CLng(X_s_C.Text)
+        s_u = CLng(X_s_A.Text)
         G1 = CLng(X_G_C.Text)
         G0 = CLng(X_G_A.Text)
-        X_kms_N_AB.Text = uni_for(f_na_pr, ppp, qqq, i, G1, G0)
+        X_kms_N_AB.Text = uni_for(f_na_pr, s_p, s_o, s_u, G1, G0)
         ' For supply (N), the loss uses A's dynamic pressure. For example, 0.35 × 42.0 = 14.7.
         X_mes_N_AB.Text = Decimal.Round(CDec(CDbl(X_kms_N_AB.Text) * CDbl(X_din_A.Text)), 1)
     End Sub
 
     Private Sub X_ras_N_AC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles X_ras_N_AC.Click
-        Dim ppp As Long
-        Dim qqq As Long
-        Dim i As Long
+        Dim s_p As Long
+        Dim s_o As Long
+        Dim s_u As Long
         Dim G1 As Long
         Dim G0 As Long
-        ppp = CLng(X_s_B.Text)
-        qqq = CLng(X_s_C.Text)
-        i = CLng(X_s_A.Text)
+        s_p = CLng(X_s_B.Text)
+        s_o = CLng(X_s_C.Text)
+        s_u = CLng(X_s_A.Text)
         G1 = CLng(X_G_C.Text)
         G0 = CLng(X_G_A.Text)
-        X_kms_N_AC.Text = uni_for(f_na_ot, ppp, qqq, i, G1, G0)
+        X_kms_N_AC.Text = uni_for(f_na_ot, s_p, s_o, s_u, G1, G0)
         X_mes_N_AC.Text = Decimal.Round(CDec(CDbl(X_kms_N_AC.Text) * CDbl(X_din_A.Text)), 1)
     End Sub
 
     Private Sub X_ras_N_AD_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles X_ras_N_AD.Click
-        Dim ppp As Long
-        Dim qqq As Long
-        Dim i As Long
+        Dim s_p As Long
+        Dim s_o As Long
+        Dim s_u As Long
         Dim G1 As Long
         Dim G0 As Long
-        ppp = CLng(X_s_B.Text)
-        qqq = CLng(X_s_D.Text)
-        i = CLng(X_s_A.Text)
+        s_p = CLng(X_s_B.Text)
+        s_o = CLng(X_s_D.Text)
+        s_u = CLng(X_s_A.Text)
         G1 = CLng(X_G_D.Text)
         G0 = CLng(X_G_A.Text)
-        X_kms_N_AD.Text = uni_for(f_na_ot, ppp, qqq, i, G1, G0)
+        X_kms_N_AD.Text = uni_for(f_na_ot, s_p, s_o, s_u, G1, G0)
         X_mes_N_AD.Text = Decimal.Round(CDec(CDbl(X_kms_N_AD.Text) * CDbl(X_din_A.Text)), 1)
     End Sub
 
     Private Sub X_ras_V_AB_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles X_ras_V_AB.Click
-        Dim ppp As Long
-        Dim qqq As Long
-        Dim i As Long
+        Dim s_p As Long
+        Dim s_o As Long
+        Dim s_u As Long
         Dim G1 As Long
         Dim G0 As Long
-        ppp = CLng(X_s_B.Text)
-        qqq = CLng(X_s_C.Text)
-        i = CLng(X_s_A.Text)
+        s_p = CLng(X_s_B.Text)
+        s_o = CLng(X_s_C.Text)
+        s_u = CLng(X_s_A.Text)
         G1 = CLng(X_G_C.Text)
         G0 = CLng(X_G_A.Text)
-        X_kms_V_AB.Text = uni_for(f_vs_pr, ppp, qqq, i, G1, G0)
+        X_kms_V_AB.Text = uni_for(f_vs_pr, s_p, s_o, s_u, G1, G0)
         ' For exhaust (V), the loss uses the dynamic pressure of the outlet section itself, here
         ' B.
         X_mes_V_AB.Text = Decimal.Round(CDec(CDbl(X_kms_V_AB.Text) * CDbl(X_din_B.Text)), 1)
     End Sub
 
     Private Sub X_ras_V_AC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles X_ras_V_AC.Click
-        Dim ppp As Long
-        Dim qqq As Long
-        Dim i As Long
+        Dim s_p As Long
+        Dim s_o As Long
+        Dim s_u As Long
         Dim G1 As Long
         Dim G0 As Long
-        ppp = CLng(X_s_B.Text)
-        qqq = CLng(X_s_C.Text)
-        i = CLng(X_s_A.Text)
+        s_p = CLng(X_s_B.Text)
+        s_o = CLng(X_s_C.Text)
+        s_u = CLng(X_s_A.Text)
         G1 = CLng(X_G_C.Text)
         G0 = CLng(X_G_A.Text)
-        X_kms_V_AC.Text = uni_for(f_vs_ot, ppp, qqq, i, G1, G0)
+        X_kms_V_AC.Text = uni_for(f_vs_ot, s_p, s_o, s_u, G1, G0)
         X_mes_V_AC.Text = Decimal.Round(CDec(CDbl(X_kms_V_AC.Text) * CDbl(X_din_C.Text)), 1)
     End Sub
 
     Private Sub X_ras_V_AD_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles X_ras_V_AD.Click
-        Dim ppp As Long
-        Dim qqq As Long
-        Dim i As Long
+        Dim s_p As Long
+        Dim s_o As Long
+        Dim s_u As Long
         Dim G1 As Long
         Dim G0 As Long
-        ppp = CLng(X_s_B.Text)
-        qqq = CLng(X_s_D.Text)
-        i = CLng(X_s_A.Text)
+        s_p = CLng(X_s_B.Text)
+        s_o = CLng(X_s_D.Text)
+        s_u = CLng(X_s_A.Text)
         G1 = CLng(X_G_D.Text)
         G0 = CLng(X_G_A.Text)
-        X_kms_V_AD.Text = uni_for(f_vs_ot, ppp, qqq, i, G1, G0)
+        X_kms_V_AD.Text = uni_for(f_vs_ot, s_p, s_o, s_u, G1, G0)
         X_mes_V_AD.Text = Decimal.Round(CDec(CDbl(X_kms_V_AD.Text) * CDbl(X_din_D.Text)), 1)
     End Sub
 
@@ -383,8 +381,8 @@ Partial Public Class VentCalc12
 
 
         ' Any of these failures ends the check before the buttons are enabled. The flow rule is
-        ' exact: for example A=1000 needs B+C+D=1000, such as 600+400+0. Rule 363 only adds the
-        ' flow hint, and both paths leave the same way.
+        ' exact: for example A=1000 needs B+C+D=1000, such as 600+400+0. The inner test only adds
+        ' the flow hint, and both paths leave the same way.
         If s1 = 0 Or s0 = 0 Or G0 = 0 Or G0 <> G0d + G1 + G2 Then
             OUTTEXT8.Clear()
             OUTTEXT8.AppendText("*** ОШИБКА ***" & vbNewLine)
@@ -397,14 +395,14 @@ Partial Public Class VentCalc12
         End If
         OUTTEXT8.Clear()
         If find_tips = 1 Then
-            Dim hmy(3) As Short
+            Dim visota(3) As Short
             ' A branch with no size selected takes A's type, so only chosen sizes are compared. A
             ' mismatch clears the output and warns, but the calculation goes on.
-            If X_Combo_A.SelectedIndex > -1 Then hmy(0) = Tips_DT.Rows(Vozd_DT.Rows(iocb(X_Combo_A.Items.IndexOf(X_Combo_A.Text)))("a"))("Тип")
-            If X_Combo_B.SelectedIndex > -1 Then hmy(1) = Tips_DT.Rows(Vozd_DT.Rows(iocb(X_Combo_B.Items.IndexOf(X_Combo_B.Text)))("a"))("Тип") Else hmy(1) = hmy(0)
-            If X_Combo_C.SelectedIndex > -1 Then hmy(2) = Tips_DT.Rows(Vozd_DT.Rows(iocb(X_Combo_C.Items.IndexOf(X_Combo_C.Text)))("a"))("Тип") Else hmy(2) = hmy(0)
-            If X_Combo_D.SelectedIndex > -1 Then hmy(3) = Tips_DT.Rows(Vozd_DT.Rows(iocb(X_Combo_D.Items.IndexOf(X_Combo_D.Text)))("a"))("Тип") Else hmy(3) = hmy(0)
-            If hmy(0) = hmy(1) And hmy(0) = hmy(2) And hmy(0) = hmy(3) Then
+            If X_Combo_A.SelectedIndex > -1 Then visota(0) = Tips_DT.Rows(Vozd_DT.Rows(iocb(X_Combo_A.Items.IndexOf(X_Combo_A.Text)))("a"))("Тип")
+            If X_Combo_B.SelectedIndex > -1 Then visota(1) = Tips_DT.Rows(Vozd_DT.Rows(iocb(X_Combo_B.Items.IndexOf(X_Combo_B.Text)))("a"))("Тип") Else visota(1) = visota(0)
+            If X_Combo_C.SelectedIndex > -1 Then visota(2) = Tips_DT.Rows(Vozd_DT.Rows(iocb(X_Combo_C.Items.IndexOf(X_Combo_C.Text)))("a"))("Тип") Else visota(2) = visota(0)
+            If X_Combo_D.SelectedIndex > -1 Then visota(3) = Tips_DT.Rows(Vozd_DT.Rows(iocb(X_Combo_D.Items.IndexOf(X_Combo_D.Text)))("a"))("Тип") Else visota(3) = visota(0)
+            If visota(0) = visota(1) And visota(0) = visota(2) And visota(0) = visota(3) Then
             Else
                 OUTTEXT8.Clear()
                 OUTTEXT8.AppendText("*** Предупреждение ***" & vbNewLine)
@@ -491,10 +489,7 @@ Partial Public Class VentCalc12
     ''' are equal.
     ''' </summary>
     Private Function estest(ByVal HH As Decimal, ByVal thot As Decimal, ByVal tcol As Decimal) As Decimal
-        Dim zzz As Decimal
-        zzz = HH * (3463 / (273 + tcol) - 3463 / (273 + thot))
-        zzz = Decimal.Round(zzz, 3)
-        Return zzz
+        Return Decimal.Round(HH * (3463 / (273 + tcol) - 3463 / (273 + thot)), 3)
     End Function
 
 End Class

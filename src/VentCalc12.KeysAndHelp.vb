@@ -12,15 +12,11 @@ Partial Public Class VentCalc12
     ''' a Text property, which lets TextBox and ComboBox handlers share this routine.
     ''' </summary>
     Private Sub testkey(ByRef keypes As System.Windows.Forms.KeyPressEventArgs, ByVal mode As Byte, ByRef tbo As Object)
-      Dim a As Short
-        Dim b As Short
-        Dim c As Short
         Select Case mode
             Case 1
                 ' The character code is used to classify the key: 48-57 are the digits 0-9, 8 is
                 ' Backspace, 13 is Enter, 44 is the comma and 45 is the minus sign.
-                a = Convert.ToInt16(keypes.KeyChar())
-                Select Case a
+                Select Case Convert.ToInt16(keypes.KeyChar())
                     Case 48 To 57
                     ' Backspace and Enter must stay unhandled so editing and confirming still work
                     ' in a filtered field.
@@ -34,8 +30,7 @@ Partial Public Class VentCalc12
 
                 End Select
             Case 2
-                b = Convert.ToInt16(keypes.KeyChar())
-                Select Case b
+                Select Case Convert.ToInt16(keypes.KeyChar())
                     Case 48 To 57
                     Case 8, 13
                     ' The comma is the only decimal separator accepted. A second one is refused as
@@ -49,8 +44,7 @@ Partial Public Class VentCalc12
                 End Select
             ' Mode 4 is for signed values. Its comma rule matches mode 2.
             Case 4
-                c = Convert.ToInt16(keypes.KeyChar())
-                Select Case c
+                Select Case Convert.ToInt16(keypes.KeyChar())
                     Case 48 To 57
                         ' A digit typed in front of the sign goes in after it.
                         If tbo.Text.IndexOf("-"c) = 0 And tbo.SelectionStart = 0 And tbo.SelectionLength = 0 Then

@@ -509,20 +509,15 @@ Partial Public Class VentCalc12
     End Function
 
     Private Sub podbor_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles podbor.Click
-        Dim mode As Byte
-        mode = 1
-        press(mode)
+        press(1)
     End Sub
 
     Private Sub raschet_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles raschet.Click
-        Dim mode As Byte
         ' A chosen duct is checked as is, otherwise one is picked.
         If ComboBox1.Text <> "" Then
-            mode = 2
-            press(mode)
+            press(2)
         Else
-            mode = 1
-            press(mode)
+            press(1)
         End If
     End Sub
 

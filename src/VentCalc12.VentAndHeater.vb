@@ -51,7 +51,7 @@ Partial Public Class VentCalc12
     Private Function VE_Podbor()
 
         eto_podbor = True
-        Dim tmp2 As Decimal
+        Dim pd_syst As Decimal
         Dim pd_soot As Decimal
         Dim podb_stat As Boolean
         podb_stat = False
@@ -74,17 +74,17 @@ Partial Public Class VentCalc12
             ' section reuses the same shared fields.
             ComboBox2_VE.SelectedIndex = ComboBox1.SelectedIndex
 
-            tmp2 = final.Text
+            pd_syst = final.Text
 
             sum.Text = CDec(z_v.Text) + CDec(z_a.Text)
             L.Text = H_v.Text
             press(1)
             ComboBox1_VE.SelectedIndex = ComboBox1.SelectedIndex
-            tmp2 = tmp2 + CDec(final.Text)
+            pd_syst = pd_syst + CDec(final.Text)
 
             G_VE.Text = g.Text
 
-            If tmp2 <= pd_soot Then
+            If pd_syst <= pd_soot Then
                 podb_stat = True
                 Exit For
             End If
@@ -100,7 +100,7 @@ Partial Public Class VentCalc12
 
         If podb_stat = True Then
 
-            syst.Text = tmp2
+            syst.Text = pd_syst
             grav.Text = pd_soot
         Else
 
@@ -137,54 +137,54 @@ Partial Public Class VentCalc12
     ''' </summary>
     Private Function TestVE() As Byte
 
-        Dim tmp As Byte
-        tmp = 0
+        Dim oshibka As Byte
+        oshibka = 0
 
         If Not IsNumeric(t_v.Text) Then
-            tmp = 1
+            oshibka = 1
         End If
 
         If Not IsNumeric(t_n.Text) Then
-            tmp = 1
+            oshibka = 1
         End If
 
         If Not IsNumeric(G_VE.Text) Then
-            tmp = 1
+            oshibka = 1
         End If
 
         If Not IsNumeric(k_g.Text) Then
-            tmp = 1
+            oshibka = 1
         End If
 
         If Not IsNumeric(z_r.Text) Then
-            tmp = 1
+            oshibka = 1
         End If
 
         If Not IsNumeric(z_g.Text) Then
-            tmp = 1
+            oshibka = 1
         End If
 
         If Not IsNumeric(z_o.Text) Then
-            tmp = 1
+            oshibka = 1
         End If
 
         If Not IsNumeric(z_v.Text) Then
-            tmp = 1
+            oshibka = 1
         End If
 
         If Not IsNumeric(z_a.Text) Then
-            tmp = 1
+            oshibka = 1
         End If
 
         If Not IsNumeric(L_g.Text) Then
-            tmp = 1
+            oshibka = 1
         End If
 
         If Not IsNumeric(H_v.Text) Then
-            tmp = 1
+            oshibka = 1
         End If
 
-        If tmp = 1 Then
+        If oshibka = 1 Then
 
             Label5_VE.Text = "*** ОШИБКА ***" & vbCrLf & "Одно из полей не заполнено!"
 
@@ -194,9 +194,9 @@ Partial Public Class VentCalc12
             If Val(t_v.Text) < 12 Or Val(t_v.Text) > 40 Then
 
                 Label5_VE.Text = "*** ОШИБКА ***" & vbCrLf & "Проверьте внутреннюю температуру!"
-                tmp = 1
+                oshibka = 1
 
-                Return tmp
+                Return oshibka
 
             End If
 
@@ -204,33 +204,33 @@ Partial Public Class VentCalc12
 
                 Label5_VE.Text = "*** ОШИБКА ***" & vbCrLf & "Проверьте наружную температуру!"
                 MsgBox(Val(t_n.Text))
-                tmp = 1
+                oshibka = 1
 
-                Return tmp
+                Return oshibka
 
             End If
 
             If Val(H_v.Text) < 1 Then
 
                 Label5_VE.Text = "*** ОШИБКА ***" & vbCrLf & "Высота канала меньше 1 метра!"
-                tmp = 1
+                oshibka = 1
 
-                Return tmp
+                Return oshibka
 
             End If
 
             If Val(G_VE.Text) < 10 Or Val(G_VE.Text) > 500 Then
 
                 Label5_VE.Text = "*** ОШИБКА ***" & vbCrLf & "Расход воздуха выше или ниже допустимого(10-500)"
-                tmp = 1
+                oshibka = 1
 
-                Return tmp
+                Return oshibka
 
             End If
 
         End If
 
-        Return tmp
+        Return oshibka
 
     End Function
 #End Region
