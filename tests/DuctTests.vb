@@ -1,4 +1,4 @@
-''' <summary>Jobs 4 to 8 and 15: straight duct, label for CAD, diffuser/confuser, bends, calls for other code.</summary>
+''' <summary>Straight duct, label for CAD, diffuser/confuser, bends, calls for other code.</summary>
 Public Class DuctTests
 
     <Fact>

@@ -1,6 +1,6 @@
 Imports System.IO
 
-''' <summary>Jobs 1, 2, 3, 12, 13 and 14 of the scope: start, duct list, non-standard size, help and key filters, window, navigation.</summary>
+''' <summary>Start, duct list, non-standard size, help and key filters, window, navigation.</summary>
 Public Class FrameTests
 
     Private Shared Function Items(ByVal box As ListBox) As List(Of String)

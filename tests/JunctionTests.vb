@@ -1,4 +1,4 @@
-''' <summary>Job 9: branch junctions (B8 ... B23 on panel bet_8).</summary>
+''' <summary>Branch junctions (B8 ... B23 on panel bet_8).</summary>
 Public Class JunctionTests
 
     Private Shared Function Junction(ByVal scheme As Integer) As Prog

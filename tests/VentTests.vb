@@ -1,4 +1,4 @@
-''' <summary>Jobs 10 and 11: natural ventilation (alef_ve) and heater (alef_kalor).</summary>
+''' <summary>Natural ventilation (alef_ve) and heater (alef_kalor).</summary>
 Public Class VentTests
 
     Private Shared Function Ve() As Prog
